@@ -1,0 +1,57 @@
+Partial Class frmPhieuXuat
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LayoutControl2 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents txtTenKH As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dNgayLap As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtMaKH As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lblKhachHang As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblNgayLap As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtSoPhieu As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblSoPhieu As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents SplitContainerControl1 As DevExpress.XtraEditors.SplitContainerControl
+    Friend WithEvents gv1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents gv2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents lblTT As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblSL As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDG As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lbltenhang As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblmaso As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmdUpdate As System.Windows.Forms.Button
+    Friend WithEvents cmdDelete As System.Windows.Forms.Button
+    Friend WithEvents cmdAdd As System.Windows.Forms.Button
+    Friend WithEvents txtSL As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTT As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtMaMH As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTenMH As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents cmdXoa As System.Windows.Forms.Button
+    Friend WithEvents cmdLuu As System.Windows.Forms.Button
+    Friend WithEvents cmdMoi As System.Windows.Forms.Button
+    Friend WithEvents cmdDong As System.Windows.Forms.Button
+    Friend WithEvents cmdSua As System.Windows.Forms.Button
+    Friend WithEvents cmdBoQua As System.Windows.Forms.Button
+    Friend WithEvents dChonNgay As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents cmdXem As System.Windows.Forms.Button
+    Friend WithEvents lblHTTT As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lbldvt As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtID As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PanelControl6 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents txtDVT As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDonGia As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cobHTTT As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmdInA5 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdInA4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents chkKhuyenMai As DevExpress.XtraEditors.CheckEdit
+End Class

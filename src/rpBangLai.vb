@@ -1,0 +1,9 @@
+''' <summary>
+''' Bands, labels and A5 page setup live in the designer partial.
+''' </summary>
+Public Class rpBangLai
+
+    Private Sub rpChamCong_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+
+    End Sub
+End Class
