@@ -1,0 +1,74 @@
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs test bodies on one long-lived UI thread, so the program's default form instances
+''' (frmMain, frmFlash, ...) are the same from test to test, as in the running program.
+''' </summary>
+Public Module GiaoDien
+    Private ReadOnly viec As New BlockingCollection(Of Action)
+    Private luong As Thread
+
+    Public Sub Chay(ByVal thanViec As Action)
+        If luong Is Nothing Then
+            luong = New Thread(Sub()
+                                   For Each a As Action In viec.GetConsumingEnumerable()
+                                       a()
+                                   Next
+                               End Sub)
+            luong.IsBackground = True
+            luong.SetApartmentState(ApartmentState.STA)
+            luong.Start()
+        End If
+        Dim loi As Exception = Nothing
+        Using xong As New ManualResetEventSlim
+            viec.Add(Sub()
+                         Try
+                             thanViec()
+                         Catch ex As Exception
+                             loi = ex
+                         Finally
+                             xong.Set()
+                         End Try
+                     End Sub)
+            xong.Wait()
+        End Using
+        If loi IsNot Nothing Then Throw New Exception(loi.Message, loi)
+    End Sub
+End Module
+
+''' <summary>
+''' Answers the program's message boxes while a test runs: each box that opens is recorded and
+''' closed with the next answer given (OK when none is left).
+''' </summary>
+Public Class HopThoai
+    Implements IDisposable
+
+    Public ReadOnly DaHien As New List(Of String)
+    Private ReadOnly traLoi As New Queue(Of DialogResult)
+    Private WithEvents dongHo As New System.Windows.Forms.Timer With {.Interval = 50}
+
+    Public Sub New(ParamArray cauTraLoi() As DialogResult)
+        For Each d In cauTraLoi
+            traLoi.Enqueue(d)
+        Next
+        dongHo.Start()
+    End Sub
+
+    Private Sub dongHo_Tick(sender As Object, e As EventArgs) Handles dongHo.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If f.GetType.Name = "MessageBoxForm" AndAlso f.Visible Then
+                DaHien.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                f.DialogResult = If(traLoi.Count > 0, traLoi.Dequeue, DialogResult.OK)
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        dongHo.Stop()
+        dongHo.Dispose()
+    End Sub
+End Class
