@@ -577,7 +577,7 @@ Public Class frmMain
         MyProcess.Start() 'start the process (open the document)
     End Sub
 
-    Private Sub barThoat_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barThoat.ItemClick
+    Private Sub barThoat_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barThoat.ItemClick, mnThoat.ItemClick
         Me.Close()
     End Sub
 

@@ -148,12 +148,13 @@ CREATE TABLE dbo.tbl_confighethong (
 );
 GO
 
--- Slip print (rpPhieuXuatA5TL): names fixed by the report's columns and bindings.
+-- Slip print (rpPhieuXuatA5TL): names fixed by the report's columns and bindings; the report
+-- numbers the lines with a running sum of stt, so each line gives 1.
 CREATE VIEW dbo.vPhieuXuat AS
 SELECT px.id, px.sophieu AS [Số phiếu], px.ngaylap AS [Ngày lập], kh.tenkh AS [Đơn vị], kh.mst,
        kh.diachi AS [Địa chỉ], kh.stk AS [Số TK], px.tongtien AS [Tổng tiền], ct.mamh AS [Mã MH],
        mh.tenmh AS [Tên MH], ct.dvt AS [ĐVT], ct.sl, ct.km AS [KM], ct.dg AS [Đơn giá],
-       ct.tt AS [Thành tiền], ct.stt
+       ct.tt AS [Thành tiền], 1 AS stt
 FROM dbo.tbl_phieuxuat AS px
 INNER JOIN dbo.tbl_khachhang AS kh ON kh.makh = px.makh
 INNER JOIN dbo.tbl_ctpxuat   AS ct ON ct.id = px.id

@@ -527,6 +527,7 @@ Namespace DevExpress.XtraEditors
         Inherits CheckBox
 
         Private ReadOnly _props As New RepositoryItemCheckEdit
+        Private _lastState As CheckState = CheckState.Unchecked
         Private _focusColored As Boolean
         Private _normalBack As Color
 
@@ -547,6 +548,17 @@ Namespace DevExpress.XtraEditors
         Private Sub OnPropertiesChanged(sender As Object, e As EventArgs)
             Text = _props.Caption
             _props.Appearance.ApplyTo(Me)
+        End Sub
+
+        Protected Overrides Sub OnCheckStateChanged(e As EventArgs)
+            If CheckState = _lastState Then Return
+            _lastState = CheckState
+            MyBase.OnCheckStateChanged(e)
+        End Sub
+
+        Protected Overrides Sub OnCheckedChanged(e As EventArgs)
+            MyBase.OnCheckedChanged(e)
+            OnCheckStateChanged(e)   ' Mono's Checked setter raises no CheckStateChanged of its own
         End Sub
 
         Protected Overrides Sub OnEnter(e As EventArgs)

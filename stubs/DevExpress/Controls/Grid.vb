@@ -183,6 +183,20 @@ Namespace DevExpress.XtraGrid
             StandardTab = True
         End Sub
 
+        ''' <summary>True while the DataGridView moves its current cell on its own (handle creation).</summary>
+        Friend Suppress As Boolean
+        Friend Event HandleReady As EventHandler
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            Suppress = True
+            Try
+                MyBase.OnHandleCreated(e)
+            Finally
+                Suppress = False
+            End Try
+            RaiseEvent HandleReady(Me, EventArgs.Empty)
+        End Sub
+
         Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
             If (keyData And Keys.KeyCode) = Keys.Enter AndAlso Not IsCurrentCellInEditMode Then
                 OnKeyDown(New KeyEventArgs(keyData))
@@ -700,6 +714,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 RemoveHandler og.ColumnWidthChanged, AddressOf Grid_LayoutChanged
                 RemoveHandler og.Scroll, AddressOf Grid_LayoutChanged
                 RemoveHandler og.SizeChanged, AddressOf Grid_LayoutChanged
+                RemoveHandler og.HandleReady, AddressOf Grid_HandleReady
             End If
             Dim gc As GridControl = GridControl
             If gc Is Nothing Then Return
@@ -713,6 +728,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler g.ColumnWidthChanged, AddressOf Grid_LayoutChanged
             AddHandler g.Scroll, AddressOf Grid_LayoutChanged
             AddHandler g.SizeChanged, AddressOf Grid_LayoutChanged
+            AddHandler g.HandleReady, AddressOf Grid_HandleReady
             gc.FilterStrip.View = Me
             gc.Footer.View = Me
             gc.Footer.Grid = g
@@ -1275,6 +1291,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Try
                 If idx < 0 Then
                     g.ClearSelection()
+                    If g.CurrentCell IsNot Nothing AndAlso Not g.IsCurrentCellInEditMode Then g.CurrentCell = Nothing
                 Else
                     Dim col As Integer = g.CurrentCellAddress.X
                     If col < 0 OrElse Not g.Columns(col).Visible Then
@@ -1297,9 +1314,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return LineHandle(_lines(index))
         End Function
 
+        Private Sub Grid_HandleReady(sender As Object, e As EventArgs)
+            SyncSelection()
+        End Sub
+
         Private Sub Grid_CurrentCellChanged(sender As Object, e As EventArgs)
-            If _syncing OrElse _displayDirty Then Return
-            Dim g As DataGridView = DirectCast(sender, DataGridView)
+            Dim g As DxDataGridView = DirectCast(sender, DxDataGridView)
+            If _syncing OrElse _displayDirty OrElse g.Suppress Then Return
             If g.CurrentCellAddress.Y < 0 Then Return
             Dim gc As GridColumn = If(g.CurrentCellAddress.X >= 0 AndAlso g.CurrentCellAddress.X < Columns.Count, Columns(g.CurrentCellAddress.X), Nothing)
             If gc IsNot Nothing Then _focusedColumn = gc
@@ -1308,7 +1329,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private Sub Grid_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
             If e.RowIndex < 0 Then Return
-            RaiseEvent RowClick(Me, New RowClickEventArgs(New MouseEventArgs(e.Button, e.Clicks, e.X, e.Y, e.Delta), HandleAtLine(e.RowIndex)))
+            Dim h As Integer = HandleAtLine(e.RowIndex)
+            If h <> _focused AndAlso h <> XtraGrid.GridControl.InvalidRowHandle Then SetFocused(h)
+            RaiseEvent RowClick(Me, New RowClickEventArgs(New MouseEventArgs(e.Button, e.Clicks, e.X, e.Y, e.Delta), h))
         End Sub
 
         Private Sub Grid_KeyUp(sender As Object, e As KeyEventArgs)

@@ -1,0 +1,16 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class rpThongKeGiaoHangCT
+    Inherits rpThongKe
+
+    'NOTE: The bands and labels come from rpThongKe; this procedure sets the query and the columns.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.DataMember = "vThongKeXuatChiTiet"
+        Me.AddColumn("Mã hàng", 0.8R)
+        Me.AddColumn("Tên hàng", 2.0R)
+        Me.AddColumn("ĐVT", 0.6R)
+        Me.AddColumn("SL", 0.7R, "{0:n0}", True)
+        Me.AddColumn("KM", 0.7R, "{0:n0}", True)
+        Me.AddColumn("Tổng tiền", 1.1R, "{0:n0}", True)
+    End Sub
+End Class
