@@ -41,6 +41,28 @@ Public Module GiaoDien
 End Module
 
 ''' <summary>
+''' The report shown in the newest open preview (frmIn or a print preview window).
+''' </summary>
+Public Module XemIn
+    Public Function BaoCaoDangXem() As DevExpress.XtraReports.UI.XtraReport
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse
+            For Each c In TatCa(f).OfType(Of DevExpress.XtraPrinting.Preview.DocumentViewer)
+                Return c.DocumentSource
+            Next
+        Next
+        Return Nothing
+    End Function
+
+    Public Function ChuTrenTrang(ByVal rp As DevExpress.XtraReports.UI.XtraReport) As String
+        Return String.Join("|", rp.Pages.SelectMany(Function(p) p.Texts))
+    End Function
+
+    Private Function TatCa(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(TatCa(x)))
+    End Function
+End Module
+
+''' <summary>
 ''' Answers the program's message boxes while a test runs: each box that opens is recorded and
 ''' closed with the next answer given (OK when none is left).
 ''' </summary>
