@@ -40,11 +40,7 @@ Public Class ClsDuLieuCSDLTests
     Public Sub LoadConfigReadsTheSavedRowAndDefaultsWithoutOne()
         dl.LoadConfig()
         Assert.Equal("Tăng dần", ts_kieusort)
-        Dim cols As String = "N'Đơn vị A',N'Số 1',N'090',N'Huế',N'MST',N'STK',N'BH',N'TT',N'tk',N'" & dl.Encrypt("mk1") & "',N'tk2',N'" & dl.Encrypt("mk2") & "',N'p',N'q',N'r',N'ck',N'01GTKT',N'AA/24',N'',N'Tahoma',9.5,N'Arial',11,N'logo.png',N'255,1,2,3',N'255,4,5,6',90,2,4,N'Chữ hoa',N'Giảm dần',N'/tmp'"
-        For i As Integer = 33 To 47
-            cols &= "," & (i Mod 2)
-        Next
-        ChaySql("insert into tbl_confighethong values(" & cols & ")")
+        CoSoDuLieu.ThemThamSo("Đơn vị A", "/tmp")
         dl.LoadConfig()
         Assert.Equal("Đơn vị A", ts_tendonvi)
         Assert.Equal("mk1", dl.Decrypt(ts_matkhauhd))

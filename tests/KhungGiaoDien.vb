@@ -41,6 +41,19 @@ Public Module GiaoDien
 End Module
 
 ''' <summary>
+''' Raises a control's own event as the user's key or focus change would (OnKeyDown, OnLostFocus).
+''' </summary>
+Public Module SuKien
+    Public Sub Phim(ByVal c As Control, ByVal k As Keys)
+        GoiSuKien(c, "OnKeyDown", New KeyEventArgs(k))
+    End Sub
+
+    Public Sub GoiSuKien(ByVal c As Control, ByVal ten As String, ByVal e As EventArgs)
+        c.GetType.GetMethod(ten, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(c, {e})
+    End Sub
+End Module
+
+''' <summary>
 ''' The report shown in the newest open preview (frmIn or a print preview window).
 ''' </summary>
 Public Module XemIn
@@ -71,6 +84,7 @@ Public Class HopThoai
 
     Public ReadOnly DaHien As New List(Of String)
     Private ReadOnly traLoi As New Queue(Of DialogResult)
+    Private ReadOnly viecForm As New Dictionary(Of String, Action(Of Form))
     Private WithEvents dongHo As New System.Windows.Forms.Timer With {.Interval = 50}
 
     Public Sub New(ParamArray cauTraLoi() As DialogResult)
@@ -80,11 +94,21 @@ Public Class HopThoai
         dongHo.Start()
     End Sub
 
+    ''' <summary>Runs viec once on the form of that name when it shows (a dialog of the program).</summary>
+    Public Sub KhiHien(ByVal tenForm As String, ByVal viec As Action(Of Form))
+        viecForm(tenForm) = viec
+    End Sub
+
     Private Sub dongHo_Tick(sender As Object, e As EventArgs) Handles dongHo.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
             If f.GetType.Name = "MessageBoxForm" AndAlso f.Visible Then
                 DaHien.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
                 f.DialogResult = If(traLoi.Count > 0, traLoi.Dequeue, DialogResult.OK)
+            ElseIf viecForm.ContainsKey(f.Name) AndAlso f.Visible Then
+                Dim viec = viecForm(f.Name)
+                viecForm.Remove(f.Name)
+                DaHien.Add(f.Name)
+                viec(f)
             End If
         Next
     End Sub
