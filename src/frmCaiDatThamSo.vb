@@ -32,4 +32,56 @@ Partial Public Class frmCaiDatThamSo
     Dim number As Boolean
     Dim strcapnhatcu As String
     Dim strcapnhatmoi As String
+
+    Private Sub frmCaiDatThamSo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        SetFont()
+        LoadDulieu()
+    End Sub
+
+    Private Sub frmCaiDatThamSo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.Escape Then
+            Me.Close()
+        End If
+    End Sub
+
+    'Enter chuyển sang ô kế tiếp; độ dài mã, phần trăm và số lẻ chỉ nhận chữ số
+    Private Sub ONhap_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtTenDV.KeyDown, txtDiachi.KeyDown, txtDienthoai.KeyDown, txtDiadanh.KeyDown, txtMST.KeyDown, txtSoTK.KeyDown, txtTenBH.KeyDown, txtTenTT.KeyDown, txtTKHD.KeyDown, txtMKHD.KeyDown, txtTKPH.KeyDown, txtMKPH.KeyDown, txtServicepublish.KeyDown, txtServiceProtalcal.KeyDown, txtServiceBusiness.KeyDown, txtChuKS.KeyDown, txtMauHD.KeyDown, txtKHHD.KeyDown, pathHinhnen.KeyDown, btFontHT.KeyDown, btFontRP.KeyDown, pathHinhlogo.KeyDown, pMauText.KeyDown, pMauGrid.KeyDown, txtPTrp.KeyDown, txtSole.KeyDown, txtLenMaMH.KeyDown, cobDinhdang.KeyDown, cobKieusort.KeyDown, pathSaoluu.KeyDown, chkHienMST.KeyDown, chkHienSTK.KeyDown, chkHTBH.KeyDown, chkHTTT.KeyDown, chkTrukhohang.KeyDown, chkTrukhoHD.KeyDown, chkNhapSoLo.KeyDown, chkNhapHanDung.KeyDown, chkChonNgayNX.KeyDown, chkNhapgia.KeyDown, chkDangnhap.KeyDown, chkTinhtruoc.KeyDown, chkTinhsau.KeyDown, chkXuatChuavat.KeyDown, chkXuatCoVat.KeyDown, chkRangBuotTienMat.KeyDown, chkHDDT.KeyDown
+        number = False
+        If e.KeyCode = Keys.Enter Then
+            Me.SelectNextControl(sender, True, True, True, True)
+        ElseIf (sender Is txtLenMaMH Or sender Is txtPTrp Or sender Is txtSole) And e.KeyCode <> Keys.Back And e.KeyCode <> Keys.Delete Then
+            ' Keys 48-57 are the top-row digits and 96-105 the keypad digits.
+            number = Not ((e.KeyCode >= 48 And e.KeyCode <= 57) Or (e.KeyCode >= 96 And e.KeyCode <= 105))
+        End If
+    End Sub
+
+    Private Sub OSo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLenMaMH.KeyPress, txtPTrp.KeyPress, txtSole.KeyPress
+        If number Then
+            e.Handled = True
+            number = False
+        End If
+    End Sub
+
+    Private Sub pathHinh_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles pathHinhnen.ButtonClick, pathHinhlogo.ButtonClick
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            sender.Text = OpenFileDialog1.FileName
+        End If
+    End Sub
+
+    Private Sub pathSaoluu_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles pathSaoluu.ButtonClick
+        FolderBrowserDialog1.SelectedPath = pathSaoluu.Text
+        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
+            pathSaoluu.Text = FolderBrowserDialog1.SelectedPath
+        End If
+    End Sub
+
+    Private Sub btFont_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles btFontHT.ButtonClick, btFontRP.ButtonClick
+        If FontDialog1.ShowDialog() = DialogResult.OK Then
+            sender.Text = FontDialog1.Font.Name
+        End If
+    End Sub
+
+    Private Sub cmdThoat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdThoat.Click
+        Me.Close()
+    End Sub
 End Class
