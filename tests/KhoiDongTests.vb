@@ -113,4 +113,21 @@ Public Class KhoiDongTests
                           Assert.Equal("", bienchon)
                       End Sub)
     End Sub
+
+    <Fact>
+    Public Sub HoTroTuXaStartsTheRemoteSupportProgramBesideIt()
+        GiaoDien.Chay(Sub()
+                          ' Beside the program means beside the running exe; under the test host that is the host's folder.
+                          Dim tep As String = IO.Path.Combine(Application.StartupPath, "TeamViewerQS.exe")
+                          IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TeamViewerQS.exe"), tep, True)
+                          Try
+                              Beer_agent.My.MyProject.Forms.frmMain.barHoTroTuXa.PerformClick()
+                              Dim chay = Process.GetProcesses.Where(Function(p) IO.File.Exists("/proc/" & p.Id & "/cmdline") AndAlso IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("TeamViewerQS.exe")).ToList
+                              Assert.Single(chay)
+                              chay(0).Kill()
+                          Finally
+                              IO.File.Delete(tep)
+                          End Try
+                      End Sub)
+    End Sub
 End Class
