@@ -260,7 +260,7 @@ Public Class frmKhachHang
                 Dim r1 As SqlDataReader = d.ExeCuteReader(sql)
                 If r1.Read = True Then
                     r1.Close()
-                    MsgBox("Trong danh mục nhà cung cấp có mặc định rồi, không thể mặc định cùng lúc 2 nhà cung cấp")
+                    MsgBox("Trong danh mục khách hàng có mặc định rồi, không thể mặc định cùng lúc 2 khách hàng")
                     chkMacDinh.Focus()
                     Exit Sub
                 End If
@@ -301,7 +301,7 @@ Public Class frmKhachHang
             d.ExeCuteNonquery(sql)
             ' Log row: time, account, action, values before the edit, values after. There is no
             ' column list, so the order must match tbl_nhatky.
-            sql = "insert into tbl_nhatky values('" & Now.ToString("MM/dd/yyyy hh:mm:ss") & "','" & ChuanSQL(taikhoan) & "',N'Cập nhật thông tin khách hàng',N'" & ChuanSQL(strcapnhatcu) & "',N'" & ChuanSQL(strcapnhatmoi) & "')"
+            sql = "insert into tbl_nhatky values('" & Now.ToString("MM/dd/yyyy HH:mm:ss") & "','" & ChuanSQL(taikhoan) & "',N'Cập nhật thông tin khách hàng',N'" & ChuanSQL(strcapnhatcu) & "',N'" & ChuanSQL(strcapnhatmoi) & "')"
             d.ExeCuteNonquery(sql)
             ' The reload keeps indext, so the edited row stays focused as long as its position did
             ' not change.
@@ -420,7 +420,7 @@ Public Class frmKhachHang
                 ' An empty after-value marks the log row as a deletion.
                 strcapnhatmoi = ""
                 strcapnhatcu = "Mã KH: " + txtMaKH.Text + "; Tên KH: " + txtTenKH.Text + "; Địa chỉ: " + txtDiaChi.Text + "; Điện thoại: " + txtDienThoai.Text + "; Fax: " + txtFax.Text + "; Mail: " + txtMail.Text + "; Mã số thuế: " + txtMST.Text + "; Số TK: " + txtSoTK.Text + "; Chủ TK: " + txtChuTK.Text + "; Ngân hàng: " + txtNganHang.Text + "; Mặc định: " & chkMacDinh.CheckState
-                sql = "insert into tbl_nhatky values('" & Now.ToString("MM/dd/yyyy hh:mm:ss") & "','" & ChuanSQL(taikhoan) & "',N'Xóa nhà cung cấp',N'" & ChuanSQL(strcapnhatcu) & "',N'" & ChuanSQL(strcapnhatmoi) & "')"
+                sql = "insert into tbl_nhatky values('" & Now.ToString("MM/dd/yyyy HH:mm:ss") & "','" & ChuanSQL(taikhoan) & "',N'Xóa khách hàng',N'" & ChuanSQL(strcapnhatcu) & "',N'" & ChuanSQL(strcapnhatmoi) & "')"
                 d1.ExeCuteNonquery(sql)
                 sql = "delete from tbl_khachhang where makh=N'" & ChuanSQL(txtMaKH.Text) & "'"
                 d1.ExeCuteNonquery(sql)

@@ -90,7 +90,7 @@ Public Class frmMain
             sl = True
             dl = New ClsDuLieu
             ' A log row is written only after the backup statement has run without an exception.
-            Dim sql_nhatky As String = "insert into tbl_nhatky values('" & Now.ToString("MM/dd/yyyy hh:mm:ss") & "','" & Replace(taikhoan, "'", "''") & "',N'Sao lưu dữ liệu mặc định',N'',N'')"
+            Dim sql_nhatky As String = "insert into tbl_nhatky values('" & Now.ToString("MM/dd/yyyy HH:mm:ss") & "','" & Replace(taikhoan, "'", "''") & "',N'Sao lưu dữ liệu mặc định',N'',N'')"
             dl.ExeCuteNonquery(sql_nhatky)
             Call frmFlash.Close()
             Application.DoEvents()

@@ -311,7 +311,7 @@ Public Class frmMatHang
             ' The time is written as MM/dd/yyyy text. strcapnhatcu was captured when Sửa was
             ' pressed, so the log pairs the before and after states of the same code.
             msg = "insert into tbl_nhatky values(" & "'" & Now.ToString("MM/dd/yyyy HH:mm:ss") & _
-            "','" & ChuoiSql(taikhoan) & "',N'Chập nhật mặt hàng',N'" & ChuoiSql(strcapnhatcu) & "',N'" & ChuoiSql(strcapnhatmoi) & "')"
+            "','" & ChuoiSql(taikhoan) & "',N'Cập nhật mặt hàng',N'" & ChuoiSql(strcapnhatcu) & "',N'" & ChuoiSql(strcapnhatmoi) & "')"
             cls.ExeCuteNonquery(msg)
             LoadHangHoa()
             MsgBox("Sửa thành công")

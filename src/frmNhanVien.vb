@@ -286,7 +286,7 @@ Public Class frmNhanVien
             ' strcapnhatcu holds the record as it was when Sửa was pressed, and strcapnhatmoi
             ' holds the values just saved. Both must be built before this insert. The timestamp is
             ' written month first.
-            str = "insert into tbl_nhatky values('" & Now.ToString("MM/dd/yyyy hh:mm:ss") & "','" & ChuoiSql(taikhoan) & "',N'Chập nhật nhân viên',N'" & ChuoiSql(strcapnhatcu) & "',N'" & ChuoiSql(strcapnhatmoi) & "')"
+            str = "insert into tbl_nhatky values('" & Now.ToString("MM/dd/yyyy HH:mm:ss") & "','" & ChuoiSql(taikhoan) & "',N'Cập nhật nhân viên',N'" & ChuoiSql(strcapnhatcu) & "',N'" & ChuoiSql(strcapnhatmoi) & "')"
             cl.ExeCuteNonquery(str)
             ' The edited row is patched in place instead of reloaded, so the grid keeps its
             ' position. indext must still point at the row that was edited.
@@ -394,7 +394,7 @@ Public Class frmNhanVien
             strcapnhatmoi = ""
             ' The journal entry is written before the delete runs. strcapnhatmoi is empty because
             ' nothing remains after a deletion.
-            str = "insert into tbl_nhatky values('" & Now.ToString("MM/dd/yyyy hh:mm:ss") & "','" & ChuoiSql(taikhoan) & "',N'Xoá nhân viên',N'" & ChuoiSql(strcapnhatcu) & "',N'" & ChuoiSql(strcapnhatmoi) & "')"
+            str = "insert into tbl_nhatky values('" & Now.ToString("MM/dd/yyyy HH:mm:ss") & "','" & ChuoiSql(taikhoan) & "',N'Xoá nhân viên',N'" & ChuoiSql(strcapnhatcu) & "',N'" & ChuoiSql(strcapnhatmoi) & "')"
             cl.ExeCuteNonquery(str)
 
             str = "delete from tbl_nhanvien where manv=N'" & ChuoiSql(txtMaNV.Text) & "'"

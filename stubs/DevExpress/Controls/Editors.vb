@@ -101,7 +101,7 @@ Namespace DevExpress.XtraEditors
             Return Convert.ToString(value, CultureInfo.CurrentCulture)
         End Function
 
-        Friend Shared Function IsNumber(value As Object) As Boolean
+        Private Shared Function IsNumber(value As Object) As Boolean
             Return TypeOf value Is Decimal OrElse TypeOf value Is Double OrElse TypeOf value Is Single OrElse
                 TypeOf value Is Integer OrElse TypeOf value Is Long OrElse TypeOf value Is Short OrElse TypeOf value Is Byte
         End Function
@@ -135,6 +135,7 @@ Namespace DevExpress.XtraEditors
             MaxLength = If(_props.MaxLength > 0, _props.MaxLength, 32767)
             CharacterCasing = _props.CharacterCasing
             PasswordChar = If(_props.UseSystemPasswordChar, "*"c, ChrW(0))
+            _editValue = NormalizeEditValue(_editValue)   ' e.g. a mask made numeric in code
             If Not Focused Then ShowText(FormatEditValue(_editValue))
         End Sub
 

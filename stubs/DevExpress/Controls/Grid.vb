@@ -183,7 +183,8 @@ Namespace DevExpress.XtraGrid
             StandardTab = True
         End Sub
 
-        ''' <summary>True while the DataGridView moves its current cell on its own (handle creation).</summary>
+        ''' <summary>True while the DataGridView moves its current cell on its own (Mono's rebinding
+        ''' on handle creation and on a new BindingContext); HandleReady follows.</summary>
         Friend Suppress As Boolean
         Friend Event HandleReady As EventHandler
 
@@ -191,6 +192,16 @@ Namespace DevExpress.XtraGrid
             Suppress = True
             Try
                 MyBase.OnHandleCreated(e)
+            Finally
+                Suppress = False
+            End Try
+            RaiseEvent HandleReady(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnBindingContextChanged(e As EventArgs)
+            Suppress = True
+            Try
+                MyBase.OnBindingContextChanged(e)
             Finally
                 Suppress = False
             End Try
@@ -674,6 +685,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private _displayDirty As Boolean = True
         Private _refreshQueued, _bestFitPending, _showEditorPending, _syncing As Boolean
         Private _columnsBuilt As Boolean
+        Private _stripColumns As String
 
         Public Event RowClick As RowClickEventHandler
         Public Event FocusedRowChanged As FocusedRowChangedEventHandler
@@ -1141,7 +1153,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 _syncing = False
             End Try
             gc.FilterStrip.Visible = OptionsView.ShowAutoFilterRow
-            If gc.FilterStrip.Visible AndAlso gc.FilterStrip.Controls.Count <> g.Columns.Cast(Of DataGridViewColumn)().Count(Function(c) c.Visible) Then
+            Dim shown As String = String.Join(vbTab, g.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Select(Function(c) c.Name))
+            If shown <> _stripColumns Then
+                _stripColumns = shown
                 gc.FilterStrip.Rebuild(g, _filters)
             End If
             gc.FilterStrip.Arrange(g)
@@ -1164,14 +1178,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 dc.Name = c.FieldName
                 dc.HeaderText = c.Caption
                 dc.SortMode = DataGridViewColumnSortMode.Programmatic
-                If TextEdit_IsNumeric(c.ColumnType) Then dc.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                If IsNumericType(c.ColumnType) Then dc.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
                 g.Columns.Add(dc)
             Next
             _columnsBuilt = True
-            If GridControl IsNot Nothing Then GridControl.FilterStrip.Rebuild(g, _filters)
         End Sub
 
-        Private Shared Function TextEdit_IsNumeric(t As Type) As Boolean
+        Private Shared Function IsNumericType(t As Type) As Boolean
             Return t Is GetType(Decimal) OrElse t Is GetType(Double) OrElse t Is GetType(Single) OrElse t Is GetType(Integer) OrElse
                 t Is GetType(Long) OrElse t Is GetType(Short) OrElse t Is GetType(Byte)
         End Function
@@ -1248,7 +1261,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
                     r.Cells(firstShown).Value = _groupColumn.Caption & ": " & _groupColumn.DisplayFormat.GetDisplayText(grp.Key)
                 Else
                     For Each item As GridGroupSummaryItem In GroupSummary
-                        Dim col As GridColumn = If(item.ShowInGroupColumnFooter, Columns(item.FieldName))
+                        ' The item may name a column of an earlier binding: columns are found by field name.
+                        Dim col As GridColumn = Columns(If(item.ShowInGroupColumnFooter IsNot Nothing, item.ShowInGroupColumnFooter.FieldName, item.FieldName))
                         If col Is Nothing Then Continue For
                         Dim idx As Integer = Columns.ToList().IndexOf(col)
                         r.Cells(idx).Value = FormatSummary(item.DisplayFormat, ComputeSummary(item.FieldName, item.SummaryType, line.Index))
