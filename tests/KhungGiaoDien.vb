@@ -1,7 +1,3 @@
-Imports System.Collections.Concurrent
-Imports System.Reflection
-Imports System.Threading
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
@@ -9,22 +5,22 @@ Imports System.Threading
 ''' (frmMain, frmFlash, ...) are the same from test to test, as in the running program.
 ''' </summary>
 Public Module GiaoDien
-    Private ReadOnly viec As New BlockingCollection(Of Action)
-    Private luong As Thread
+    Private ReadOnly viec As New Collections.Concurrent.BlockingCollection(Of Action)
+    Private luong As Threading.Thread
 
     Public Sub Chay(ByVal thanViec As Action)
         If luong Is Nothing Then
-            luong = New Thread(Sub()
+            luong = New Threading.Thread(Sub()
                                    For Each a As Action In viec.GetConsumingEnumerable()
                                        a()
                                    Next
                                End Sub)
             luong.IsBackground = True
-            luong.SetApartmentState(ApartmentState.STA)
+            luong.SetApartmentState(Threading.ApartmentState.STA)
             luong.Start()
         End If
         Dim loi As Exception = Nothing
-        Using xong As New ManualResetEventSlim
+        Using xong As New Threading.ManualResetEventSlim
             viec.Add(Sub()
                          Try
                              thanViec()
@@ -50,6 +46,13 @@ Public Module SuKien
 
     Public Sub GoiSuKien(ByVal c As Control, ByVal ten As String, ByVal e As EventArgs)
         c.GetType.GetMethod(ten, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>Types a file name into Mono's open/save dialog (a "DialogForm" while shown) and presses its button.</summary>
+    Public Sub ChonTep(ByVal hop As FileDialog, ByVal tep As String)
+        Dim truong = Function(ten As String) CType(GetType(FileDialog).GetField(ten, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(hop), Control)
+        truong("fileNameComboBox").Text = tep
+        CType(truong("openSaveButton"), Button).PerformClick()
     End Sub
 End Module
 
@@ -104,10 +107,11 @@ Public Class HopThoai
             If f.GetType.Name = "MessageBoxForm" AndAlso f.Visible Then
                 DaHien.Add(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
                 f.DialogResult = If(traLoi.Count > 0, traLoi.Dequeue, DialogResult.OK)
-            ElseIf viecForm.ContainsKey(f.Name) AndAlso f.Visible Then
-                Dim viec = viecForm(f.Name)
-                viecForm.Remove(f.Name)
-                DaHien.Add(f.Name)
+            ElseIf f.Visible AndAlso viecForm.ContainsKey(If(f.Name <> "", f.Name, f.GetType.Name)) Then
+                Dim ten As String = If(f.Name <> "", f.Name, f.GetType.Name)
+                Dim viec = viecForm(ten)
+                viecForm.Remove(ten)
+                DaHien.Add(ten)
                 viec(f)
             End If
         Next

@@ -1100,17 +1100,31 @@ Namespace DevExpress.XtraGrid.Views.Grid
             QueueRefresh()
         End Sub
 
-        ''' <summary>Writes the shown columns and rows to a file, tab-separated (minimal; a real
-        ''' .xls writer is issue 12).</summary>
+        ''' <summary>Writes the shown columns and rows to an Excel 97-2003 (.xls) file through NPOI:
+        ''' the captions in the first row, then each row, numbers as numbers and other values as
+        ''' shown.</summary>
         Public Sub ExportToXls(filePath As String)
             EnsureRows()
             Dim shown = Columns.Where(Function(c) c.Visible).ToList()
-            Using w As New IO.StreamWriter(filePath, False, System.Text.Encoding.Unicode)
-                w.WriteLine(String.Join(vbTab, shown.Select(Function(c) c.Caption)))
-                For h As Integer = 0 To _rows.Count - 1
-                    Dim hh As Integer = h
-                    w.WriteLine(String.Join(vbTab, shown.Select(Function(c) GetRowCellDisplayText(hh, c))))
+            Dim book As New NPOI.HSSF.UserModel.HSSFWorkbook()
+            Dim sheet = book.CreateSheet("Sheet1")
+            Dim header = sheet.CreateRow(0)
+            For c As Integer = 0 To shown.Count - 1
+                header.CreateCell(c).SetCellValue(shown(c).Caption)
+            Next
+            For h As Integer = 0 To _rows.Count - 1
+                Dim row = sheet.CreateRow(h + 1)
+                For c As Integer = 0 To shown.Count - 1
+                    Dim v As Object = GetRowCellValue(h, shown(c).FieldName)
+                    If TypeOf v Is Double OrElse TypeOf v Is Decimal OrElse TypeOf v Is Integer OrElse TypeOf v Is Long Then
+                        row.CreateCell(c).SetCellValue(CDbl(v))
+                    Else
+                        row.CreateCell(c).SetCellValue(GetRowCellDisplayText(h, shown(c)))
+                    End If
                 Next
+            Next
+            Using f As New IO.FileStream(filePath, IO.FileMode.Create)
+                book.Write(f)
             End Using
         End Sub
 
