@@ -200,7 +200,7 @@ Partial Public Class frmPhieuXuat
 
             ' The journal stores the previous snapshot next to the new one, so the two states can
             ' be compared.
-            sql = "insert into tbl_nhatky values('" & Now.ToString("MM/dd/yyyy hh:mm:ss") & "','" & Replace(taikhoan, "'", "''") & "',N'" & "Cập nhật phiếu xuất" & "',N'" & Replace(strcapnhatcu, "'", "''") & "',N'" & Replace(strcapnhatmoi, "'", "''") & "')"
+            sql = "insert into tbl_nhatky values('" & Now.ToString("MM/dd/yyyy HH:mm:ss") & "','" & Replace(taikhoan, "'", "''") & "',N'" & "Cập nhật phiếu xuất" & "',N'" & Replace(strcapnhatcu, "'", "''") & "',N'" & Replace(strcapnhatmoi, "'", "''") & "')"
             cls.ExeCuteNonquery(sql)
             ' The new state becomes the baseline, so the next edit is journaled against this save.
             strcapnhatcu = strcapnhatmoi

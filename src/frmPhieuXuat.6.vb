@@ -65,7 +65,7 @@ Partial Public Class frmPhieuXuat
 
             ' Snapshot of the slip before editing; line items are appended inside the " [" opened
             ' here and closed after the loop.
-            strcapnhatcu = "Số phiếu: " & txtSoPhieu.Text & "; ngày lập: " & dNgayLap.Text & "; Mã KH: " & txtMaKH.Text & "; HTTT: " & cobHTTT.Text & "; Tổng tiền: " & Replace(TT, ",", ".") & "; Tháng: " & dNgayLap.DateTime.Month & "; Năm: " & dNgayLap.DateTime.Year & " ["
+            strcapnhatcu = "Số phiếu: " & txtSoPhieu.Text & "; ngày lập: " & dNgayLap.Text & "; Mã KH: " & txtMaKH.Text & "; HTTT: " & cobHTTT.Text & "; Tổng tiền: " & Replace(GridView2.Columns(5).SummaryItem.SummaryValue, ",", ".") & "; Tháng: " & dNgayLap.DateTime.Month & "; Năm: " & dNgayLap.DateTime.Year & " ["
 
             ' With no line items the loop does not run and the snapshot ends in "[]".
             For i = 0 To GridView2.RowCount - 1
@@ -180,7 +180,7 @@ Partial Public Class frmPhieuXuat
                 Dim id, i As Integer
                 ' The old contents are captured from the form and grid before the delete, because
                 ' they are gone afterwards.
-                strcapnhatcu = "Số phiếu: " & txtSoPhieu.Text & "; ngày lập: " & dNgayLap.Text & "; Mã KH: " & txtMaKH.Text & "; HTTT: " & cobHTTT.Text & "; Tổng tiền: " & Replace(TT, ",", ".") & "; Tháng: " & dNgayLap.DateTime.Month & "; Năm: " & dNgayLap.DateTime.Year & " ["
+                strcapnhatcu = "Số phiếu: " & txtSoPhieu.Text & "; ngày lập: " & dNgayLap.Text & "; Mã KH: " & txtMaKH.Text & "; HTTT: " & cobHTTT.Text & "; Tổng tiền: " & Replace(GridView2.Columns(5).SummaryItem.SummaryValue, ",", ".") & "; Tháng: " & dNgayLap.DateTime.Month & "; Năm: " & dNgayLap.DateTime.Year & " ["
 
                 For i = 0 To GridView2.RowCount - 1
                     mamh = GridView2.GetRowCellValue(i, "Mã MH")
@@ -197,7 +197,7 @@ Partial Public Class frmPhieuXuat
                 ' prefix keeps the Vietnamese text as Unicode. Values go in by column position:
                 ' time, account, action, old contents, new contents. The new contents are empty
                 ' because a delete has no replacement.
-                Dim sqlnhatky As String = "insert into tbl_nhatky values('" & DateAndTime.Now.ToString("MM/dd/yyyy hh:mm:ss") & "','" & Replace(taikhoan, "'", "''") & "',N'Xoá phiếu xuất',N'" & Replace(strcapnhatcu, "'", "''") & "',N'" & Replace(strcapnhatmoi, "'", "''") & "')"
+                Dim sqlnhatky As String = "insert into tbl_nhatky values('" & DateAndTime.Now.ToString("MM/dd/yyyy HH:mm:ss") & "','" & Replace(taikhoan, "'", "''") & "',N'Xoá phiếu xuất',N'" & Replace(strcapnhatcu, "'", "''") & "',N'" & Replace(strcapnhatmoi, "'", "''") & "')"
                 ' The log entry is written first, so a failed delete below does not remove it.
                 db.ExeCuteNonquery(sqlnhatky)
 

@@ -72,6 +72,7 @@ Partial Public Class frmPhieuXuat
 
     Private Sub cmdXem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdXem.Click
         LoadPhieu()
+        LoadPhieuGiaoHang()
     End Sub
 
     Private Sub txtSoPhieu_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSoPhieu.KeyDown
@@ -378,12 +379,12 @@ Partial Public Class frmPhieuXuat
             MsgBox("Chưa có đơn vị tính")
             txtDVT.Focus()
 
-        ElseIf txtSL.Text <= 0 Then
+        ElseIf Val(txtSL.EditValue) <= 0 Then
             MsgBox("Số lượng không hợp lệ")
             txtSL.Focus()
         Else
             If chkKhuyenMai.Checked = False Then
-                If txtDonGia.Text <= 0 Then
+                If Val(txtDonGia.EditValue) <= 0 Then
                     MsgBox("Đơn giá không hợp lệ")
                     txtDonGia.Focus()
                     Return
@@ -391,9 +392,8 @@ Partial Public Class frmPhieuXuat
             End If
 
             Dim idx As Integer
-            ' CInt rounds halves to even, so a quantity of 2.5 becomes 2 and at a price of 10000
-            ' gives a total of 20000, while column 3 stores the unrounded 2.5.
-            Dim sl As Integer = CInt(Val(txtSL.EditValue))
+            ' The quantity keeps its decimal, so 2.5 at a price of 10000 gives a total of 25000.
+            Dim sl As Double = Val(txtSL.EditValue)
             Dim dg As Double = Val(txtDonGia.EditValue)
 
             Dim tt As Double

@@ -26,13 +26,13 @@ Partial Public Class frmPhieuXuat
                 txtDVT.Focus()
                 Exit Sub
             End If
-            If txtSL.Text <= 0 Then
+            If Val(txtSL.EditValue) <= 0 Then
                 MsgBox("Số lượng không hợp lệ")
                 txtSL.Focus()
                 Exit Sub
             End If
             If chkKhuyenMai.Checked = False Then
-                If txtDonGia.Text <= 0 Then
+                If Val(txtDonGia.EditValue) <= 0 Then
                     MsgBox("Đơn giá không hợp lệ")
                     txtDonGia.Focus()
                     Exit Sub
@@ -45,7 +45,7 @@ Partial Public Class frmPhieuXuat
             ' the values captured at the last row click, so the entry records both the old and the
             ' new item.
             Dim strsqlnhatky As String = "insert into tbl_nhatky values('" & _
-                                                Now.ToString("MM/dd/yyyy hh:mm:ss") & "','" & _
+                                                Now.ToString("MM/dd/yyyy HH:mm:ss") & "','" & _
                                                 Replace(taikhoan, "'", "''") & "',N'Cập nhật phiếu xuất, sửa chi tiết hàng đổi thành hàng khác',N'Mã hàng sửa: " & Replace(mamhs, "'", "''") & _
                                                 "; Số lượng sửa: " & sls & _
                                                 "; ID sửa: " & idsuact & _
@@ -244,13 +244,8 @@ Partial Public Class frmPhieuXuat
         End If
         selectcombo = True
         LoadPhieuGiaoHang()
-        ' Debt collected is looked up only when the chosen truck is the one in tenxe. Any other
-        ' truck clears the field.
-        If cobTenXe.Text <> tenxe Then
-            txtGomNo.Text = ""
-        Else
-            txtGomNo.Text = GomNo()
-        End If
+        ' The debt collected shown is the one of the chosen truck's trip.
+        txtGomNo.Text = GomNo()
     End Sub
 
     Private Sub cobSoChuyen_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cobSoChuyen.KeyDown
@@ -264,12 +259,7 @@ Partial Public Class frmPhieuXuat
     Private Sub cobSoChuyen_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cobSoChuyen.SelectedIndexChanged
         selectcombo = True
         LoadPhieuGiaoHang()
-        ' Same rule as for the truck: the debt is only shown when the trip matches sochuyen.
-        If Val(cobSoChuyen.Text) <> sochuyen Then
-            txtGomNo.Text = ""
-        Else
-            txtGomNo.Text = GomNo()
-        End If
+        txtGomNo.Text = GomNo()
     End Sub
 
     ' IN PHIEU GIAO
