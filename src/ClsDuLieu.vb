@@ -8,23 +8,42 @@ Public Class ClsDuLieu
         Return "Server=" & server & ";Database=" & db & ";User Id=" & user & ";Password=" & pwd
     End Function
 
+    'Câu lệnh với các tham số, thamso gồm từng cặp tên, giá trị
+    Private Shared Function LenhSQL(ByVal conn As SqlClient.SqlConnection, ByVal sql As String, ByVal thamso() As Object) As SqlClient.SqlCommand
+        Dim cmd As New SqlClient.SqlCommand(sql, conn)
+        For i As Integer = 0 To thamso.Length - 2 Step 2
+            cmd.Parameters.AddWithValue(thamso(i), thamso(i + 1))
+        Next
+        Return cmd
+    End Function
+
     ''' <summary>
     ''' Returns an open reader. Each reader has its own connection, closed with the reader, so
     ''' readers may nest.
     ''' </summary>
-    Public Function ExeCuteReader(ByVal sql As String) As SqlClient.SqlDataReader
+    Public Function ExeCuteReader(ByVal sql As String, ByVal ParamArray thamso() As Object) As SqlClient.SqlDataReader
         Dim conn As New SqlClient.SqlConnection(connectstring)
         conn.Open()
-        Dim cmd As New SqlClient.SqlCommand(sql, conn)
-        Return cmd.ExecuteReader(CommandBehavior.CloseConnection)
+        Return LenhSQL(conn, sql, thamso).ExecuteReader(CommandBehavior.CloseConnection)
     End Function
 
-    Public Sub ExeCuteNonquery(ByVal sql As String)
+    Public Sub ExeCuteNonquery(ByVal sql As String, ByVal ParamArray thamso() As Object)
         Using conn As New SqlClient.SqlConnection(connectstring)
             conn.Open()
-            Dim cmd As New SqlClient.SqlCommand(sql, conn)
-            cmd.ExecuteNonQuery()
+            LenhSQL(conn, sql, thamso).ExecuteNonQuery()
         End Using
+    End Sub
+
+    'Câu lệnh select có trả về dòng nào không
+    Public Function CoDong(ByVal sql As String, ByVal ParamArray thamso() As Object) As Boolean
+        Using dr As SqlClient.SqlDataReader = ExeCuteReader(sql, thamso)
+            Return dr.Read
+        End Using
+    End Function
+
+    'Ghi nhật ký: thời gian, tài khoản, thao tác, giá trị cũ, giá trị mới
+    Public Sub GhiNhatKy(ByVal thaotac As String, ByVal cu As String, ByVal moi As String)
+        ExeCuteNonquery("insert into tbl_nhatky values(@thoigian, @taikhoan, @thaotac, @cu, @moi)", "@thoigian", Now, "@taikhoan", If(taikhoan, ""), "@thaotac", thaotac, "@cu", cu, "@moi", moi)
     End Sub
 
     'Giá trị số lớn nhất của cột (bỏ qua mã không phải số)
@@ -176,11 +195,8 @@ Public Class ClsDuLieu
 
     'Tên nhân viên theo mã
     Public Function Laytendangnhap(ByVal manv As String) As String
-        Using conn As New SqlClient.SqlConnection(connectstring)
-            conn.Open()
-            Dim cmd As New SqlClient.SqlCommand("select hoten from tbl_nhanvien where manv=@manv", conn)
-            cmd.Parameters.AddWithValue("@manv", If(manv, ""))
-            Return If(cmd.ExecuteScalar, "").ToString
+        Using dr As SqlClient.SqlDataReader = ExeCuteReader("select hoten from tbl_nhanvien where manv=@manv", "@manv", If(manv, ""))
+            Return If(dr.Read, dr.GetString(0), "")
         End Using
     End Function
 End Class

@@ -4,7 +4,7 @@
 ''' maloaichon, tenloaichon and cochon.
 ''' </summary>
 Public Class frmLoaiHang
-
+    Dim dl As New ClsDuLieu
     Dim dt_table As New DataTable
     Dim dt_view As New DataView
     Dim dt_adapter As New SqlClient.SqlDataAdapter
@@ -22,33 +22,6 @@ Public Class frmLoaiHang
     ''' </summary>
     Dim strcapnhatcu, strcapnhatmoi As String
 
-    'Câu lệnh SQL với các tham số, thamso gồm từng cặp tên, giá trị
-    Private Function LenhSQL(ByVal conn As SqlClient.SqlConnection, ByVal sql As String, ByVal thamso() As Object) As SqlClient.SqlCommand
-        Dim cmd As New SqlClient.SqlCommand(sql, conn)
-        For i As Integer = 0 To thamso.Length - 2 Step 2
-            cmd.Parameters.AddWithValue(thamso(i), thamso(i + 1))
-        Next
-        Return cmd
-    End Function
-    Private Sub ThucThi(ByVal sql As String, ByVal ParamArray thamso() As Object)
-        Using conn As New SqlClient.SqlConnection(connectstring)
-            conn.Open()
-            LenhSQL(conn, sql, thamso).ExecuteNonQuery()
-        End Using
-    End Sub
-    'Câu lệnh select có trả về dòng nào không
-    Private Function CoDong(ByVal sql As String, ByVal ParamArray thamso() As Object) As Boolean
-        Using conn As New SqlClient.SqlConnection(connectstring)
-            conn.Open()
-            Using rd As SqlClient.SqlDataReader = LenhSQL(conn, sql, thamso).ExecuteReader()
-                Return rd.Read()
-            End Using
-        End Using
-    End Function
-    'Ghi nhật ký: thời gian, tài khoản, thao tác, giá trị cũ, giá trị mới
-    Private Sub GhiNhatKy(ByVal thaotac As String, ByVal cu As String, ByVal moi As String)
-        ThucThi("insert into tbl_nhatky values(@thoigian, @taikhoan, @thaotac, @cu, @moi)", "@thoigian", Now, "@taikhoan", If(taikhoan, ""), "@thaotac", thaotac, "@cu", cu, "@moi", moi)
-    End Sub
     Private Function ChuoiCapNhat() As String
         Return "Mã loại: " & txtMaLoai.Text & "; Tên loại: " & txtTenLoai.Text & "; Mặc định: " & chkMacDinh.CheckState
     End Function
@@ -205,20 +178,19 @@ Public Class frmLoaiHang
         If chkMacDinh.Checked Then macdinh = 1 Else macdinh = 0
         strcapnhatmoi = ChuoiCapNhat()
         If moi Then
-            If CoDong("select maloai from tbl_loaihang where maloai=@maloai", "@maloai", txtMaLoai.Text) Then
+            If dl.CoDong("select maloai from tbl_loaihang where maloai=@maloai", "@maloai", txtMaLoai.Text) Then
                 MsgBox("Loại hàng hóa trùng mã số")
                 Dim d As New ClsDuLieu
                 txtMaLoai.Text = d.NextId2("tbl_loaihang", "maloai")
                 Exit Sub
             End If
             ' Only one category may be the default.
-            If macdinh = 1 AndAlso CoDong("select maloai from tbl_loaihang where macdinh=1") Then
+            If macdinh = 1 AndAlso dl.CoDong("select maloai from tbl_loaihang where macdinh=1") Then
                 MsgBox("Trong danh mục loại hàng hóa có mặc định rồi, không thể mặc định cùng lúc 2 loại hàng hóa")
                 chkMacDinh.Focus()
                 Exit Sub
             End If
-            ThucThi("insert into tbl_loaihang(maloai, tenloai, macdinh) values(@maloai, @tenloai, @macdinh)", "@maloai", txtMaLoai.Text, "@tenloai", txtTenLoai.Text.Trim, "@macdinh", macdinh)
-            GhiNhatKy("Thêm loại hàng hóa", "", strcapnhatmoi)
+            dl.ExeCuteNonquery("insert into tbl_loaihang(maloai, tenloai, macdinh) values(@maloai, @tenloai, @macdinh)", "@maloai", txtMaLoai.Text, "@tenloai", txtTenLoai.Text.Trim, "@macdinh", macdinh)
             moi = False
             MoText(False)
             LoadLoaiHang(txtMaLoai.Text)
@@ -227,13 +199,13 @@ Public Class frmLoaiHang
         ElseIf sua Then
             ' The record being edited is excluded, so saving the category that is already the
             ' default is not refused.
-            If macdinh = 1 AndAlso CoDong("select maloai from tbl_loaihang where maloai<>@maloai and macdinh=1", "@maloai", txtMaLoai.Text) Then
+            If macdinh = 1 AndAlso dl.CoDong("select maloai from tbl_loaihang where maloai<>@maloai and macdinh=1", "@maloai", txtMaLoai.Text) Then
                 MsgBox("Trong danh mục loại hàng hóa có mặc định rồi, không thể mặc định cùng lúc 2 loại hàng hóa")
                 chkMacDinh.Focus()
                 Exit Sub
             End If
-            ThucThi("update tbl_loaihang set tenloai=@tenloai, macdinh=@macdinh where maloai=@maloai", "@tenloai", txtTenLoai.Text.Trim, "@macdinh", macdinh, "@maloai", txtMaLoai.Text)
-            GhiNhatKy("Cập nhật thông tin loại hàng hóa", strcapnhatcu, strcapnhatmoi)
+            dl.ExeCuteNonquery("update tbl_loaihang set tenloai=@tenloai, macdinh=@macdinh where maloai=@maloai", "@tenloai", txtTenLoai.Text.Trim, "@macdinh", macdinh, "@maloai", txtMaLoai.Text)
+            dl.GhiNhatKy("Cập nhật thông tin loại hàng hóa", strcapnhatcu, strcapnhatmoi)
             sua = False
             MoText(False)
             LoadLoaiHang(txtMaLoai.Text)
@@ -268,14 +240,14 @@ Public Class frmLoaiHang
             Exit Sub
         End If
         ' A category that products use is not deleted. This check runs before the prompt.
-        If CoDong("select mamh from tbl_mathang where maloai=@maloai", "@maloai", txtMaLoai.Text) Then
+        If dl.CoDong("select mamh from tbl_mathang where maloai=@maloai", "@maloai", txtMaLoai.Text) Then
             MsgBox("Loại hàng hóa đã sử dụng trong danh mục hàng hóa không thể xóa")
             Exit Sub
         End If
         If MsgBoxResult.Yes = MsgBox("Bạn có chắc xóa loại hàng hóa này không?", vbYesNo) Then
             ' An empty after-value marks the log row as a deletion.
-            GhiNhatKy("Xóa loại hàng hóa", ChuoiCapNhat(), "")
-            ThucThi("delete from tbl_loaihang where maloai=@maloai", "@maloai", txtMaLoai.Text)
+            dl.GhiNhatKy("Xóa loại hàng hóa", ChuoiCapNhat(), "")
+            dl.ExeCuteNonquery("delete from tbl_loaihang where maloai=@maloai", "@maloai", txtMaLoai.Text)
             ' The reload keeps indext, so the next row is shown, or the new last row.
             LoadLoaiHang()
             cmdMoi.Focus()

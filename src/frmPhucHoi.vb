@@ -3,20 +3,7 @@
 ''' frmMain.query does, and a log row is written into the restored database.
 ''' </summary>
 Public Class frmPhucHoi
-
-    'Ghi nhật ký: thời gian, tài khoản, thao tác, giá trị cũ, giá trị mới
-    Private Sub GhiNhatKy(ByVal thaotac As String, ByVal cu As String, ByVal moi As String)
-        Using conn As New SqlClient.SqlConnection(connectstring)
-            conn.Open()
-            Dim cmd As New SqlClient.SqlCommand("insert into tbl_nhatky values(@thoigian, @taikhoan, @thaotac, @cu, @moi)", conn)
-            cmd.Parameters.AddWithValue("@thoigian", Now)
-            cmd.Parameters.AddWithValue("@taikhoan", If(taikhoan, ""))
-            cmd.Parameters.AddWithValue("@thaotac", thaotac)
-            cmd.Parameters.AddWithValue("@cu", cu)
-            cmd.Parameters.AddWithValue("@moi", moi)
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
+    Dim dl As New ClsDuLieu
     Private Sub SetFont()
         txtTapTin.Properties.AppearanceFocused.BackColor = ts_colorText
         cmdPhucHoi.Left = cmdChonTapTin.Left + cmdChonTapTin.Width
@@ -62,7 +49,7 @@ Public Class frmPhucHoi
                 sqlComm.ExecuteNonQuery()
             End Using
             SqlClient.SqlConnection.ClearAllPools()
-            GhiNhatKy("Phục hồi dữ liệu", "", taptin)
+            dl.GhiNhatKy("Phục hồi dữ liệu", "", taptin)
             frmFlash.Close()
             Application.DoEvents()
             MsgBox("Phục hồi dữ liệu thành công")

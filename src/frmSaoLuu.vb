@@ -4,20 +4,7 @@
 ''' does, and a log row is written.
 ''' </summary>
 Public Class frmSaoLuu
-
-    'Ghi nhật ký: thời gian, tài khoản, thao tác, giá trị cũ, giá trị mới
-    Private Sub GhiNhatKy(ByVal thaotac As String, ByVal cu As String, ByVal moi As String)
-        Using conn As New SqlClient.SqlConnection(connectstring)
-            conn.Open()
-            Dim cmd As New SqlClient.SqlCommand("insert into tbl_nhatky values(@thoigian, @taikhoan, @thaotac, @cu, @moi)", conn)
-            cmd.Parameters.AddWithValue("@thoigian", Now)
-            cmd.Parameters.AddWithValue("@taikhoan", If(taikhoan, ""))
-            cmd.Parameters.AddWithValue("@thaotac", thaotac)
-            cmd.Parameters.AddWithValue("@cu", cu)
-            cmd.Parameters.AddWithValue("@moi", moi)
-            cmd.ExecuteNonQuery()
-        End Using
-    End Sub
+    Dim dl As New ClsDuLieu
     Private Sub SetFont()
         txtThuMuc.Properties.AppearanceFocused.BackColor = ts_colorText
         cmdSaoLuu.Left = cmdChonThuMuc.Left + cmdChonThuMuc.Width
@@ -62,7 +49,7 @@ Public Class frmSaoLuu
                 Dim sqlComm As New SqlClient.SqlCommand("backup database [" & Replace(databasename, "]", "]]") & "] to disk='" & Replace(taptin, "'", "''") & "'", sqlConn)
                 sqlComm.ExecuteNonQuery()
             End Using
-            GhiNhatKy("Sao lưu dữ liệu", "", taptin)
+            dl.GhiNhatKy("Sao lưu dữ liệu", "", taptin)
             frmFlash.Close()
             Application.DoEvents()
             MsgBox("Sao lưu dữ liệu thành công: " & taptin)

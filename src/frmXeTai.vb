@@ -3,7 +3,7 @@
 ''' not deleted.
 ''' </summary>
 Public Class frmXeTai
-
+    Dim dl As New ClsDuLieu
     Dim dt_table As New DataTable
     Dim dt_view As New DataView
     Dim dt_adapter As New SqlClient.SqlDataAdapter
@@ -21,33 +21,6 @@ Public Class frmXeTai
     ''' </summary>
     Dim strcapnhatcu, strcapnhatmoi As String
 
-    'Câu lệnh SQL với các tham số, thamso gồm từng cặp tên, giá trị
-    Private Function LenhSQL(ByVal conn As SqlClient.SqlConnection, ByVal sql As String, ByVal thamso() As Object) As SqlClient.SqlCommand
-        Dim cmd As New SqlClient.SqlCommand(sql, conn)
-        For i As Integer = 0 To thamso.Length - 2 Step 2
-            cmd.Parameters.AddWithValue(thamso(i), thamso(i + 1))
-        Next
-        Return cmd
-    End Function
-    Private Sub ThucThi(ByVal sql As String, ByVal ParamArray thamso() As Object)
-        Using conn As New SqlClient.SqlConnection(connectstring)
-            conn.Open()
-            LenhSQL(conn, sql, thamso).ExecuteNonQuery()
-        End Using
-    End Sub
-    'Câu lệnh select có trả về dòng nào không
-    Private Function CoDong(ByVal sql As String, ByVal ParamArray thamso() As Object) As Boolean
-        Using conn As New SqlClient.SqlConnection(connectstring)
-            conn.Open()
-            Using rd As SqlClient.SqlDataReader = LenhSQL(conn, sql, thamso).ExecuteReader()
-                Return rd.Read()
-            End Using
-        End Using
-    End Function
-    'Ghi nhật ký: thời gian, tài khoản, thao tác, giá trị cũ, giá trị mới
-    Private Sub GhiNhatKy(ByVal thaotac As String, ByVal cu As String, ByVal moi As String)
-        ThucThi("insert into tbl_nhatky values(@thoigian, @taikhoan, @thaotac, @cu, @moi)", "@thoigian", Now, "@taikhoan", If(taikhoan, ""), "@thaotac", thaotac, "@cu", cu, "@moi", moi)
-    End Sub
     Private Function ChuoiCapNhat() As String
         Return "Mã xe: " & txtMaXe.Text & "; Tên xe: " & txtTenXe.Text & "; Biển số: " & txtBienSo.Text
     End Function
@@ -181,22 +154,21 @@ Public Class frmXeTai
         If TextRong() = True Then Exit Sub
         strcapnhatmoi = ChuoiCapNhat()
         If moi Then
-            If CoDong("select maxe from tbl_xetai where maxe=@maxe", "@maxe", txtMaXe.Text) Then
+            If dl.CoDong("select maxe from tbl_xetai where maxe=@maxe", "@maxe", txtMaXe.Text) Then
                 MsgBox("Xe tải trùng mã số")
                 Dim d As New ClsDuLieu
                 txtMaXe.Text = d.NextId2("tbl_xetai", "maxe")
                 Exit Sub
             End If
-            ThucThi("insert into tbl_xetai(maxe, tenxe, bienso) values(@maxe, @tenxe, @bienso)", "@maxe", txtMaXe.Text, "@tenxe", txtTenXe.Text.Trim, "@bienso", txtBienSo.Text.Trim)
-            GhiNhatKy("Thêm xe tải", "", strcapnhatmoi)
+            dl.ExeCuteNonquery("insert into tbl_xetai(maxe, tenxe, bienso) values(@maxe, @tenxe, @bienso)", "@maxe", txtMaXe.Text, "@tenxe", txtTenXe.Text.Trim, "@bienso", txtBienSo.Text.Trim)
             moi = False
             MoText(False)
             LoadXeTai(txtMaXe.Text)
             MsgBox("Lưu thành công")
             cmdMoi.Focus()
         ElseIf sua Then
-            ThucThi("update tbl_xetai set tenxe=@tenxe, bienso=@bienso where maxe=@maxe", "@tenxe", txtTenXe.Text.Trim, "@bienso", txtBienSo.Text.Trim, "@maxe", txtMaXe.Text)
-            GhiNhatKy("Cập nhật thông tin xe tải", strcapnhatcu, strcapnhatmoi)
+            dl.ExeCuteNonquery("update tbl_xetai set tenxe=@tenxe, bienso=@bienso where maxe=@maxe", "@tenxe", txtTenXe.Text.Trim, "@bienso", txtBienSo.Text.Trim, "@maxe", txtMaXe.Text)
+            dl.GhiNhatKy("Cập nhật thông tin xe tải", strcapnhatcu, strcapnhatmoi)
             sua = False
             MoText(False)
             LoadXeTai(txtMaXe.Text)
@@ -231,14 +203,14 @@ Public Class frmXeTai
             Exit Sub
         End If
         ' A truck that sales slips use is not deleted. This check runs before the prompt.
-        If CoDong("select maxe from tbl_phieuxuat where maxe=@maxe", "@maxe", txtMaXe.Text) Then
+        If dl.CoDong("select maxe from tbl_phieuxuat where maxe=@maxe", "@maxe", txtMaXe.Text) Then
             MsgBox("Xe tải đã sử dụng trong phiếu xuất không thể xóa")
             Exit Sub
         End If
         If MsgBoxResult.Yes = MsgBox("Bạn có chắc xóa xe tải này không?", vbYesNo) Then
             ' An empty after-value marks the log row as a deletion.
-            GhiNhatKy("Xóa xe tải", ChuoiCapNhat(), "")
-            ThucThi("delete from tbl_xetai where maxe=@maxe", "@maxe", txtMaXe.Text)
+            dl.GhiNhatKy("Xóa xe tải", ChuoiCapNhat(), "")
+            dl.ExeCuteNonquery("delete from tbl_xetai where maxe=@maxe", "@maxe", txtMaXe.Text)
             ' The reload keeps indext, so the next row is shown, or the new last row.
             LoadXeTai()
             cmdMoi.Focus()
