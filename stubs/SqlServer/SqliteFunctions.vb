@@ -20,7 +20,7 @@ Friend Module Fn
         SyncLock DateFormats
             If Registered Then Return
             For Each t In {GetType(TsqlCollation), GetType(TsqlAdd), GetType(TsqlInt), GetType(TsqlFloat), GetType(TsqlStr),
-                           GetType(TsqlDate), GetType(TsqlYear), GetType(TsqlMonth), GetType(TsqlDay), GetType(TsqlNow), GetType(TsqlLen)}
+                           GetType(TsqlDate), GetType(TsqlYear)}
                 SqliteFunction.RegisterFunction(t)
             Next
             Registered = True
@@ -179,35 +179,3 @@ Friend Class TsqlYear
     End Function
 End Class
 
-<SqliteFunction(Name:="tsql_month", Arguments:=1, FuncType:=FunctionType.Scalar)>
-Friend Class TsqlMonth
-    Inherits DatePart
-    Protected Overrides Function Part(d As DateTime) As Integer
-        Return d.Month
-    End Function
-End Class
-
-<SqliteFunction(Name:="tsql_day", Arguments:=1, FuncType:=FunctionType.Scalar)>
-Friend Class TsqlDay
-    Inherits DatePart
-    Protected Overrides Function Part(d As DateTime) As Integer
-        Return d.Day
-    End Function
-End Class
-
-<SqliteFunction(Name:="tsql_now", Arguments:=0, FuncType:=FunctionType.Scalar)>
-Friend Class TsqlNow
-    Inherits SqliteFunction
-    Public Overrides Function Invoke(args() As Object) As Object
-        Return IsoDate(DateTime.Now)
-    End Function
-End Class
-
-<SqliteFunction(Name:="tsql_len", Arguments:=1, FuncType:=FunctionType.Scalar)>
-Friend Class TsqlLen
-    Inherits SqliteFunction
-    Public Overrides Function Invoke(args() As Object) As Object
-        If IsNull(args(0)) Then Return DBNull.Value
-        Return CLng(Convert.ToString(args(0), CultureInfo.InvariantCulture).TrimEnd(" "c).Length)
-    End Function
-End Class

@@ -261,7 +261,7 @@ Friend Module Tsql
         Return r
     End Function
 
-    ''' CONVERT, CAST, YEAR, MONTH, DAY, GETDATE, ISNULL and LEN become SQLite functions.
+    ''' CONVERT and YEAR become SQLite functions.
     Private Function RewriteFunctions(ts As List(Of Tok)) As List(Of Tok)
         Dim r As New List(Of Tok)
         Dim i = 0
@@ -275,23 +275,9 @@ Friend Module Tsql
                         Dim args = SplitArgs(inner)
                         If args.Count < 2 OrElse args.Count > 3 OrElse args(0).Count = 0 Then Throw New TsqlError(174, "The convert function requires 2 to 3 arguments.")
                         r.AddRange(ConvertCall(args(0), RewriteFunctions(args(1)), If(args.Count = 3, args(2), Nothing)))
-                    Case "CAST"
-                        Dim asAt = -1
-                        Dim depth = 0
-                        For k = 0 To inner.Count - 1
-                            If inner(k).IsOp("(") Then depth += 1
-                            If inner(k).IsOp(")") Then depth -= 1
-                            If depth = 0 AndAlso inner(k).IsWord("AS") Then asAt = k
-                        Next
-                        If asAt <= 0 Then Throw New TsqlError(102, "Incorrect syntax near 'CAST'.")
-                        r.AddRange(ConvertCall(inner.GetRange(asAt + 1, inner.Count - asAt - 1), RewriteFunctions(inner.GetRange(0, asAt)), Nothing))
                     Case Else
                         Dim name = t.Text
-                        Select Case t.Text.ToUpperInvariant()
-                            Case "YEAR", "MONTH", "DAY", "LEN" : name = "tsql_" & t.Text.ToLowerInvariant()
-                            Case "GETDATE" : name = "tsql_now"
-                            Case "ISNULL" : name = "ifnull"
-                        End Select
+                        If t.IsWord("YEAR") Then name = "tsql_year"
                         r.Add(New Tok(TK.Word, name))
                         r.Add(ts(i + 1))
                         r.AddRange(RewriteFunctions(inner))
