@@ -63,4 +63,32 @@ Public Class CaiDatThamSoTests
                           f.Close()
                       End Sub)
     End Sub
+    <Fact>
+    Public Sub FirstSaveInsertsTheRowThatLoadConfigReadsBack()
+        GiaoDien.Chay(Sub()
+                          CoSoDuLieu.TaoMoi()
+                          Dim dl As New ClsDuLieu
+                          dl.LoadConfig()
+                          Dim f As New frmCaiDatThamSo
+                          f.Show()
+                          f.txtTenDV.Text = "Đại lý mới"
+                          f.txtMKHD.Text = "bí mật"
+                          f.cobKieusort.Text = "Giảm dần"
+                          f.chkNhapgia.Checked = True
+                          f.pMauGrid.Color = Color.FromArgb(255, 10, 20, 30)
+                          Using hop As New HopThoai()
+                              f.cmdCapnhat.PerformClick()
+                          End Using
+                          ts_tendonvi = ""
+                          ts_matkhauhd = ""
+                          ts_kieusort = ""
+                          ts_nhapgia = 0
+                          dl.LoadConfig()
+                          Assert.Equal("Đại lý mới", ts_tendonvi)
+                          Assert.Equal("bí mật", dl.Decrypt(ts_matkhauhd))
+                          Assert.Equal("Giảm dần", ts_kieusort)
+                          Assert.Equal(1, ts_nhapgia)
+                          Assert.Equal(Color.FromArgb(255, 10, 20, 30).ToArgb, ts_colorGrid.ToArgb)
+                      End Sub)
+    End Sub
 End Class
