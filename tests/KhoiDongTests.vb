@@ -1,5 +1,6 @@
 ''' <summary>
-''' Start-up behind the licence check, exit with its backup question, and Hàng hóa.
+''' Start-up behind the licence check, exit with its backup question, the open forms as tabs of the
+''' main window, and Hàng hóa.
 ''' </summary>
 Public Class KhoiDongTests
 
@@ -37,6 +38,57 @@ Public Class KhoiDongTests
                               End Using
                               Assert.Single(IO.Directory.GetFiles(thuMuc, "*.bak"))
                               Assert.Equal(1, Bang("select * from tbl_nhatky where thaotac=N'Sao lưu dữ liệu mặc định'").Rows.Count)
+                          Finally
+                              IO.File.Delete(tep)
+                          End Try
+                      End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OpenFormsAreTabsOfTheMainWindowAndComeBackFillingIt()
+        GiaoDien.Chay(Sub()
+                          CoSoDuLieu.TaoMoi()
+                          CoSoDuLieu.ThemThamSo("Đại lý bia Sao Mai", IO.Path.GetTempPath)
+                          Dim tep As String = GhiConnect()
+                          Dim main = Beer_agent.My.MyProject.Forms.frmMain
+                          Try
+                              Using hop As New HopThoai(DialogResult.Yes)
+                                  hop.KhiHien("frmKichHoat", Sub(f) f.Close())
+                                  main.Show()
+                              End Using
+                              Dim vung As MdiClient = main.Controls.OfType(Of MdiClient).Single
+                              Dim goc As Point = main.PointToScreen(Point.Empty)
+                              Dim the As TabControl = Nothing
+                              Dim dayDu = Sub(f As Form)
+                                              Application.DoEvents()
+                                              Assert.Same(f, main.ActiveMdiChild)
+                                              Assert.Equal(goc, main.PointToScreen(Point.Empty))   ' no maximised child's buttons above the bars
+                                              Assert.Equal(vung.ClientRectangle, f.Bounds)
+                                              Assert.Equal(f.Text, the.SelectedTab.Text)
+                                          End Sub
+                              main.barBanRa.PerformClick()
+                              the = main.Controls.OfType(Of TabControl).Single
+                              main.mnNhanVien.PerformClick()
+                              dayDu(Beer_agent.My.MyProject.Forms.frmNhanVien)
+                              main.barBanRa.PerformClick()
+                              Dim px = Beer_agent.My.MyProject.Forms.frmPhieuXuat
+                              dayDu(px)
+                              px.cmdMoi.PerformClick()
+                              Assert.Equal("0000001", px.txtSoPhieu.Text)
+                              main.mnNhanVien.PerformClick()
+                              dayDu(Beer_agent.My.MyProject.Forms.frmNhanVien)
+                              the.SelectedIndex = 0
+                              dayDu(px)
+                              Beer_agent.My.MyProject.Forms.frmNhanVien.Close()
+                              Application.DoEvents()
+                              Assert.Equal({px.Text}, the.TabPages.Cast(Of TabPage).Select(Function(p) p.Text))
+                              px.Close()
+                              Application.DoEvents()
+                              Assert.Null(main.XtraTabbedMdiManager1.MdiParent)
+                              Assert.Empty(main.Controls.OfType(Of TabControl))
+                              Using hop As New HopThoai(DialogResult.No)
+                                  main.Close()
+                              End Using
                           Finally
                               IO.File.Delete(tep)
                           End Try
