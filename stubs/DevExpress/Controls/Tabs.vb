@@ -140,7 +140,7 @@ Namespace DevExpress.XtraTabbedMdi
                     AddHandler child.FormClosed, AddressOf Child_FormClosed
                 Next
                 Dim active As Form = _parent.ActiveMdiChild
-                If active Is Nothing OrElse PageOf(active) Is Nothing Then Return
+                If active Is Nothing Then Return
                 If active.WindowState <> FormWindowState.Normal Then active.WindowState = FormWindowState.Normal
                 active.Bounds = _parent.Controls.OfType(Of MdiClient).First.ClientRectangle
                 active.BringToFront()
@@ -168,7 +168,7 @@ Namespace DevExpress.XtraTabbedMdi
             RemoveHandler child.Resize, AddressOf Child_Changed
             RemoveHandler child.FormClosed, AddressOf Child_FormClosed
             Dim page As TabPage = PageOf(child)
-            If page Is Nothing OrElse _parent Is Nothing Then Return
+            If page Is Nothing Then Return   ' none once the manager is detached: its pages are cleared
             _tabs.TabPages.Remove(page)
             Dim parent As Form = _parent
             ' The child leaves MdiChildren only after FormClosed; the event is raised after that.
