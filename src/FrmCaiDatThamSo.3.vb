@@ -19,6 +19,18 @@ Partial Public Class frmCaiDatThamSo
             txtLenMaMH.Focus()
             Return
         End If
+        ' Both font sizes must be numbers above 0 before any global is overwritten: the Font
+        ' constructor below throws for a size of zero or less.
+        If Not IsNumeric(txtCochuHT.Text) OrElse txtCochuHT.Text <= 0 Then
+            MsgBox("Cỡ chữ không hợp lệ")
+            txtCochuHT.Focus()
+            Return
+        End If
+        If Not IsNumeric(txtCochuRP.EditValue) OrElse txtCochuRP.EditValue <= 0 Then
+            MsgBox("Cỡ chữ không hợp lệ")
+            txtCochuRP.Focus()
+            Return
+        End If
         Dim f As New ClsDuLieu
 
         ' This must be built before the globals are overwritten below, or the log would record the
@@ -71,8 +83,8 @@ Partial Public Class frmCaiDatThamSo
         ts_fontName = btFontHT.Text
 
         ts_fontsize = txtCochuHT.Text
-        ' With no font name chosen, ts_myFont keeps its previous value. The Font constructor
-        ' throws ArgumentException for a size of zero or less.
+        ' With no font name chosen, ts_myFont keeps its previous value. The size was checked
+        ' above 0 at the start.
         If ts_fontName <> "" Then
             ts_myFont = New Font(ts_fontName, ts_fontsize, FontStyle.Regular)
         End If

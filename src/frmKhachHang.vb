@@ -426,7 +426,12 @@ Public Class frmKhachHang
                 d1.ExeCuteNonquery(sql)
                 ' The row is removed from the view without reloading. indext then points at the
                 ' following row, or at the previous one when the last row was deleted. For
-                ' example, with 3 rows, deleting handle 2 leaves 2 rows and indext becomes 1.
+                ' example, with 3 rows, deleting handle 2 leaves 2 rows and indext becomes 1. A sort
+                ' since the fields were filled moves rows to other handles, so the row is first
+                ' found by its code.
+                For i As Integer = 0 To GridView1.RowCount - 1
+                    If GridView1.GetRowCellValue(i, "Mã số") = txtMaKH.Text Then indext = i
+                Next
                 GridView1.DeleteRow(indext)
                 GridView1.UpdateCurrentRow()
                 If GridView1.RowCount > 0 Then

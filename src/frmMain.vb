@@ -82,10 +82,12 @@ Public Class frmMain
             Application.DoEvents()
             ' The connection does not name the target database, because the BACKUP statement names
             ' it itself.
-            Dim sqlConn As SqlConnection = New SqlConnection("Server=" & servername & ";Database='';User Id=" & taikhoankn & ";Password=" & matkhaukn)
-            sqlConn.Open()
-            Dim sqlComm As SqlCommand = New SqlCommand(que, sqlConn)
-            sqlComm.ExecuteNonQuery()
+            Using sqlConn As SqlConnection = New SqlConnection("Server=" & servername & ";Database='';User Id=" & taikhoankn & ";Password=" & matkhaukn)
+                sqlConn.Open()
+                Using sqlComm As SqlCommand = New SqlCommand(que, sqlConn)
+                    sqlComm.ExecuteNonQuery()
+                End Using
+            End Using
             ' sl records whether the last backup succeeded. It is set to False in the error path.
             sl = True
             dl = New ClsDuLieu

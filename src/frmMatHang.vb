@@ -427,7 +427,11 @@ Public Class frmMatHang
             cls1.ExeCuteNonquery(strlenh1)
             ' The row is removed from the view instead of reloading. If the deleted row was the
             ' last one, indext steps back one. For example, deleting handle 9 of 10 rows leaves 9
-            ' rows and shows handle 8.
+            ' rows and shows handle 8. A sort since the fields were filled moves rows to other
+            ' handles, so the row is first found by its code.
+            For i As Integer = 0 To GridView1.RowCount - 1
+                If GridView1.GetRowCellValue(i, "Mã HH") = txtMaMH.Text Then indext = i
+            Next
             GridView1.DeleteRow(indext)
             GridView1.UpdateCurrentRow()
             If GridView1.RowCount > 0 Then

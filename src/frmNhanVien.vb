@@ -289,7 +289,11 @@ Public Class frmNhanVien
             str = "insert into tbl_nhatky values('" & Now.ToString("MM/dd/yyyy HH:mm:ss") & "','" & ChuoiSql(taikhoan) & "',N'Cập nhật nhân viên',N'" & ChuoiSql(strcapnhatcu) & "',N'" & ChuoiSql(strcapnhatmoi) & "')"
             cl.ExeCuteNonquery(str)
             ' The edited row is patched in place instead of reloaded, so the grid keeps its
-            ' position. indext must still point at the row that was edited.
+            ' position. A sort since the fields were filled moves rows to other handles, so the
+            ' edited row is first found by its code.
+            For i As Integer = 0 To GridView1.RowCount - 1
+                If GridView1.GetRowCellValue(i, "Mã NV") = txtMaNV.Text Then indext = i
+            Next
             GridView1.SetRowCellValue(indext, GridView1.Columns(0), txtMaNV.Text)
             GridView1.SetRowCellValue(indext, GridView1.Columns(1), txtHoTen.Text)
             GridView1.SetRowCellValue(indext, GridView1.Columns(2), txtNS.Text)
@@ -399,6 +403,9 @@ Public Class frmNhanVien
 
             str = "delete from tbl_nhanvien where manv=N'" & ChuoiSql(txtMaNV.Text) & "'"
             cl.ExeCuteNonquery(str)
+            For i As Integer = 0 To GridView1.RowCount - 1
+                If GridView1.GetRowCellValue(i, "Mã NV") = txtMaNV.Text Then indext = i
+            Next
             GridView1.DeleteRow(indext)
             GridView1.UpdateCurrentRow()
 

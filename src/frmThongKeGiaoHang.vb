@@ -273,6 +273,7 @@ Public Class frmThongKeGiaoHang
         ' Puts each slip's sum under the Tổng tiền column in the group footer, in addition to the
         ' grand total on the footer row.
         e.ShowInGroupColumnFooter = GridView2.Columns("Tổng tiền")
+        GridView2.GroupSummary.Clear()
         GridView2.GroupSummary.Add(e)
 
         ' Groups start expanded so the detail rows are visible right after loading.
@@ -319,6 +320,7 @@ Public Class frmThongKeGiaoHang
         e.SummaryType = DevExpress.Data.SummaryItemType.Sum
         e.DisplayFormat = "{0:n0}"
         e.ShowInGroupColumnFooter = GridView4.Columns("Tổng tiền")
+        GridView4.GroupSummary.Clear()
         GridView4.GroupSummary.Add(e)
 
         GridView4.ExpandAllGroups()
@@ -420,9 +422,10 @@ Public Class frmThongKeGiaoHang
                 Else
                     S3 = dTuThang.DateTime.Month
                 End If
-                ' Builds the start date as MM/dd/yyyy with zero padding so it has the same shape
-                ' as CONVERT style 101. For example, day 5, month 3, year 2024 gives "03/05/2024".
-                s4 = S3 & "/" & S2 & "/" & dTuThang.DateTime.Year
+                ' Builds the start date as yyyyMMdd with zero padding so it has the same shape
+                ' as CONVERT style 112 and sorts as a date. For example, day 5, month 3, year 2024
+                ' gives "20240305".
+                s4 = dTuThang.DateTime.Year & S3 & S2
 
                 If dDenThang.DateTime.Day < 10 Then
                     S2 = "0" & dDenThang.DateTime.Day
@@ -435,9 +438,9 @@ Public Class frmThongKeGiaoHang
                     S3 = dDenThang.DateTime.Month
                 End If
 
-                S1 = S3 & "/" & S2 & "/" & dDenThang.DateTime.Year
+                S1 = dDenThang.DateTime.Year & S3 & S2
 
-                dk = " where (CONVERT (VARCHAR(10), [Ngày lập], 101) between '" & s4 & "' and '" & S1 + "')" & sqlxt
+                dk = " where (CONVERT (VARCHAR(8), [Ngày lập], 112) between '" & s4 & "' and '" & S1 + "')" & sqlxt
                 gd = "Từ tháng " & dTuThang.Text & " đến tháng " & dDenThang.Text
             Case "Quý"
                 ' Val of an empty or non-numeric text is 0, so a blank quarter is rejected here.
@@ -545,7 +548,7 @@ Public Class frmThongKeGiaoHang
                 Else
                     S3 = dTuThang.DateTime.Month
                 End If
-                s4 = S3 & "/" & S2 & "/" & dTuThang.DateTime.Year
+                s4 = dTuThang.DateTime.Year & S3 & S2
 
                 If dDenThang.DateTime.Day < 10 Then
                     S2 = "0" & dDenThang.DateTime.Day
@@ -558,9 +561,9 @@ Public Class frmThongKeGiaoHang
                     S3 = dDenThang.DateTime.Month
                 End If
 
-                S1 = S3 & "/" & S2 & "/" & dDenThang.DateTime.Year
+                S1 = dDenThang.DateTime.Year & S3 & S2
 
-                dk = " where (CONVERT (VARCHAR(10), [Ngày lập], 101) between '" & s4 & "' and '" & S1 + "')" & sqlxt
+                dk = " where (CONVERT (VARCHAR(8), [Ngày lập], 112) between '" & s4 & "' and '" & S1 + "')" & sqlxt
                 gd = "Từ tháng " & dTuThang.Text & " đến tháng " & dDenThang.Text
             Case "Quý"
                 If Val(cobQuy.Text) <= 0 Then
@@ -990,8 +993,10 @@ Public Class frmThongKeGiaoHang
         ElseIf cobXeTai.SelectedIndex >= 0 Then
             ' The hidden cobMaXeTai list is filled in the same order as cobXeTai, so the selected
             ' name's index picks out its truck code. If the user types a name that is not in the
-            ' list, SelectedIndex is -1 and the code box is left as it was.
+            ' list, SelectedIndex is -1 and the code box is emptied, so no truck matches.
             cobMaXeTai.Text = cobMaXeTai.Properties.Items(cobXeTai.SelectedIndex)
+        Else
+            cobMaXeTai.Text = ""
         End If
     End Sub
 End Class

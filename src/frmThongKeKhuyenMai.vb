@@ -140,12 +140,12 @@ Public Class frmThongKeKhuyenMai
         If Now.Day < 10 Then
             ngay = "0" & Now.Day
         Else
-            ngay = Str(Now.Day)
+            ngay = CStr(Now.Day)
         End If
         If Now.Month < 10 Then
             thang = "0" & Now.Month
         Else
-            thang = Str(Now.Month)
+            thang = CStr(Now.Month)
         End If
         rp.lblTenDV.Text = ts_tendonvi
         rp.lblDiachi.Text = "Địa chỉ: " & ts_diachidonvi

@@ -260,6 +260,7 @@ Public Class frmThongKeXuat
         item.SummaryType = DevExpress.Data.SummaryItemType.Sum
         item.DisplayFormat = "{0:n0}"
         item.ShowInGroupColumnFooter = GridView2.Columns("Tổng tiền")
+        GridView2.GroupSummary.Clear()
         GridView2.GroupSummary.Add(item)
         GridView2.ExpandAllGroups()
         GridView2.BestFitColumns()
@@ -304,6 +305,7 @@ Public Class frmThongKeXuat
         item.SummaryType = DevExpress.Data.SummaryItemType.Sum
         item.DisplayFormat = "{0:n0}"
         item.ShowInGroupColumnFooter = GridView4.Columns("Tổng tiền")
+        GridView4.GroupSummary.Clear()
         GridView4.GroupSummary.Add(item)
         GridView4.ExpandAllGroups()
         GridView4.BestFitColumns()
@@ -400,7 +402,7 @@ Public Class frmThongKeXuat
                 Else
                     txtthang = Me.dTuThang.DateTime.Month
                 End If
-                Dim bdau As String = txtthang & "/" & txtngay & "/" & Me.dTuThang.DateTime.Year
+                Dim bdau As String = Me.dTuThang.DateTime.Year & txtthang & txtngay
                 If Me.dDenThang.DateTime.Day < 10 Then
                     txtngay = "0" & Me.dDenThang.DateTime.Day
                 Else
@@ -411,10 +413,10 @@ Public Class frmThongKeXuat
                 Else
                     txtthang = Me.dDenThang.DateTime.Month
                 End If
-                Dim kthuc As String = txtthang & "/" & txtngay & "/" & Me.dDenThang.DateTime.Year
-                ' BETWEEN compares two strings of month/day/year text here, not date values, so
-                ' the ordering is by characters, starting with the month.
-                dk = " where (CONVERT (VARCHAR(10), [Ngày lập], 101) between '" & bdau & "' and '" & kthuc & "')" & strCan
+                Dim kthuc As String = Me.dDenThang.DateTime.Year & txtthang & txtngay
+                ' BETWEEN compares two strings of year/month/day text (CONVERT style 112), so the
+                ' ordering by characters is the ordering by date.
+                dk = " where (CONVERT (VARCHAR(8), [Ngày lập], 112) between '" & bdau & "' and '" & kthuc & "')" & strCan
                 gd = "Từ ngày " & Me.dTuThang.Text & " đến ngày " & Me.dDenThang.Text
             Case "Quý"
                 ' Val returns 0 for empty or non-numeric text, so an unset quarter is rejected
@@ -526,7 +528,7 @@ Public Class frmThongKeXuat
                 Else
                     txtthang = Me.dTuThang.DateTime.Month
                 End If
-                Dim bdau As String = txtthang & "/" & txtngay & "/" & Me.dTuThang.DateTime.Year
+                Dim bdau As String = Me.dTuThang.DateTime.Year & txtthang & txtngay
                 If Me.dDenThang.DateTime.Day < 10 Then
                     txtngay = "0" & Me.dDenThang.DateTime.Day
                 Else
@@ -537,8 +539,8 @@ Public Class frmThongKeXuat
                 Else
                     txtthang = Me.dDenThang.DateTime.Month
                 End If
-                Dim kthuc As String = txtthang & "/" & txtngay & "/" & Me.dDenThang.DateTime.Year
-                dk = " where (CONVERT (VARCHAR(10), [Ngày lập], 101) between '" & bdau & "' and '" & kthuc & "')" & strCan
+                Dim kthuc As String = Me.dDenThang.DateTime.Year & txtthang & txtngay
+                dk = " where (CONVERT (VARCHAR(8), [Ngày lập], 112) between '" & bdau & "' and '" & kthuc & "')" & strCan
                 gd = "Từ ngày " & Me.dTuThang.Text & " đến ngày " & Me.dDenThang.Text
             Case "Quý"
                 If Val(Me.cobQuy.Text) <= 0 Then
@@ -770,7 +772,7 @@ Public Class frmThongKeXuat
                     Dim cb As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     ' Late-bound Excel calls made under a non-en-US thread culture are known to
                     ' fail on some Excel installations. The culture is therefore switched before
-                    ' Excel is started.
+                    ' Excel is started, and put back when the export is done.
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     Dim appExcel As Object
                     appExcel = CreateObject("Excel.Application")
@@ -789,6 +791,7 @@ Public Class frmThongKeXuat
                     ' Excel is made visible only after the save and the success message, leaving
                     ' the workbook open for the user.
                     mysheet.application.visible = True
+                    System.Threading.Thread.CurrentThread.CurrentCulture = cb
                 Else
                     frmFlash.Close()
                 End If
@@ -819,6 +822,7 @@ Public Class frmThongKeXuat
                     frmFlash.Close()
                     MsgBox("Export excel thành công")
                     mysheet.application.visible = True
+                    System.Threading.Thread.CurrentThread.CurrentCulture = cb
                 Else
                     frmFlash.Close()
                 End If
@@ -849,6 +853,7 @@ Public Class frmThongKeXuat
                     frmFlash.Close()
                     MsgBox("Export excel thành công")
                     mysheet.application.visible = True
+                    System.Threading.Thread.CurrentThread.CurrentCulture = cb
                 Else
                     frmFlash.Close()
                 End If
@@ -879,6 +884,7 @@ Public Class frmThongKeXuat
                     frmFlash.Close()
                     MsgBox("Export excel thành công")
                     mysheet.application.visible = True
+                    System.Threading.Thread.CurrentThread.CurrentCulture = cb
                 Else
                     frmFlash.Close()
                 End If

@@ -617,7 +617,7 @@ Partial Class rpPhieuXuatA5TL
         Me.txtTongCong.StylePriority.UseFont = False
         Me.txtTongCong.StylePriority.UseTextAlignment = False
         XrSummary2.FormatString = "{0:n0}"
-        XrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Report
         Me.txtTongCong.Summary = XrSummary2
         Me.txtTongCong.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
         '

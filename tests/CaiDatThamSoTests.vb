@@ -64,6 +64,29 @@ Public Class CaiDatThamSoTests
                       End Sub)
     End Sub
     <Fact>
+    Public Sub AFontWithoutASizeAboveZeroIsRefusedAndNothingChanges()
+        GiaoDien.Chay(Sub()
+                          Dim f = MoForm()
+                          f.txtTenDV.Text = "Không lưu"
+                          f.btFontHT.Text = "Arial"
+                          f.txtCochuHT.Text = "0"
+                          Using hop As New HopThoai()
+                              f.cmdCapnhat.PerformClick()
+                              f.txtCochuHT.Text = "10"
+                              f.btFontRP.Text = "Arial"
+                              f.txtCochuRP.Text = ""
+                              f.cmdCapnhat.PerformClick()
+                              Assert.Equal({"Cỡ chữ không hợp lệ", "Cỡ chữ không hợp lệ"}, hop.DaHien)
+                          End Using
+                          Assert.Equal("Đại lý bia Sao Mai", ts_tendonvi)
+                          Assert.Equal("Tahoma", ts_fontName)
+                          Assert.Equal("Đại lý bia Sao Mai", Bang("select tendv from tbl_confighethong").Rows(0)(0))
+                          Assert.Equal(0, Bang("select * from tbl_nhatky").Rows.Count)
+                          f.Close()
+                      End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FirstSaveInsertsTheRowThatLoadConfigReadsBack()
         GiaoDien.Chay(Sub()
                           CoSoDuLieu.TaoMoi()

@@ -147,6 +147,33 @@ Public Class KhoiDongTests
     End Sub
 
     <Fact>
+    Public Sub HangHoaDeletedAfterASortLeavesTheOthersShown()
+        GiaoDien.Chay(Sub()
+                          CoSoDuLieu.TaoMoi()
+                          ts_kieusort = "Tăng dần"
+                          ChaySql("insert into tbl_loaihang values(N'L1',N'Bia chai',1)")
+                          For Each mh In {"N'001',N'Bia A'", "N'002',N'Bia B'", "N'003',N'Bia C'"}
+                              ChaySql("insert into tbl_mathang values(" & mh & ",N'Thùng',1,2,N'L1')")
+                          Next
+                          Dim f As New frmMatHang
+                          f.Show()
+                          Assert.Equal("001", f.txtMaMH.Text)
+                          ' two clicks on the name header sort it descending: Bia C, Bia B, Bia A
+                          Dim luoi = f.gv1.Controls.OfType(Of DataGridView).Single
+                          For lan = 1 To 2
+                              SuKien.GoiSuKien(luoi, "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(1, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+                          Next
+                          Assert.Equal("003", f.GridView1.GetRowCellValue(0, "Mã HH"))
+                          Using hop As New HopThoai(DialogResult.Yes)
+                              f.cmdXoa.PerformClick()
+                          End Using
+                          Assert.Equal({"002", "003"}, Bang("select mamh from tbl_mathang order by mamh").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+                          Assert.Equal({"003", "002"}, Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) f.GridView1.GetRowCellValue(i, "Mã HH")))
+                          f.Close()
+                      End Sub)
+    End Sub
+
+    <Fact>
     Public Sub HangHoaPickerFillsTheSalesSlipLine()
         GiaoDien.Chay(Sub()
                           CoSoDuLieu.TaoMoi()

@@ -248,6 +248,14 @@ Public Class PhieuXuatTests
                           Assert.Contains(FormatNumber(1000000, 0), chu)
                           Assert.Contains(FormatNumber(3000000, 0), chu)
                           Assert.DoesNotContain("Bia Sài Gòn", chu)
+                          ' over two pages the total under Cộng is the slip's, not the last page's
+                          For i = 4 To 43
+                              ChaySql("insert into tbl_ctpxuat values(1,N'01',N'Thùng',200000,1,200000," & i & ",0)")
+                          Next
+                          f.cmdIn.PerformClick()
+                          rp = BanIn()
+                          Assert.True(rp.Pages.Count > 1)
+                          Assert.Equal(FormatNumber(11000000, 0), rp.Pages.Last.Items.Single(Function(t) t.ControlName = "txtTongCong").Text)
                           f.Close()
                       End Sub)
     End Sub

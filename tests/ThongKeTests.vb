@@ -126,6 +126,10 @@ Public Class ThongKeTests
                           f.dTuThang.EditValue = New Date(2024, 3, 10)
                           f.dDenThang.EditValue = New Date(2024, 6, 2)
                           Assert.Equal("2:4000 | 3:4000 {0000003=3000,0000004=1000} | 3:4000 {1-Quán Một-Huế-090=3000,2-Quán Hai-Đà Nẵng-091=1000} | 3:25:4000", Xem(f))
+                          ' a period across a year end holds the days between, and no other year's
+                          f.dTuThang.EditValue = New Date(2023, 6, 1)
+                          f.dDenThang.EditValue = New Date(2024, 3, 31)
+                          Assert.Equal("3:6500 | 5:6500 {0000001=2000,0000002=1500,0000003=3000} | 5:6500 {1-Quán Một-Huế-090=5000,2-Quán Hai-Đà Nẵng-091=1500} | 5:37:6500", Xem(f))
                           f.cobLoai.Text = "Quý"
                           f.cobQuy.Text = "2"
                           f.dNam.EditValue = New Date(2024, 1, 1)
@@ -164,6 +168,11 @@ Public Class ThongKeTests
                           f.txtMaKH.Text = "2"
                           chu = InTab(f.XtraTabControl1, f.cmdIn, 0, GetType(rpThongKePhieuXuat), "THỐNG KÊ PHIẾU XUẤT", "Tháng 03/2024")
                           Assert.Contains("|Tổng tiền|0000002|05/03/2024|2|Quán Hai|Đà Nẵng|Công nợ|" & N0(1500) & "|Tổng cộng|" & N0(1500) & "|", chu)
+                          f.cobLoai.Text = "Giai đoạn"
+                          f.dTuThang.EditValue = New Date(2023, 6, 1)
+                          f.dDenThang.EditValue = New Date(2024, 3, 31)
+                          chu = InTab(f.XtraTabControl1, f.cmdIn, 0, GetType(rpThongKePhieuXuat), "THỐNG KÊ PHIẾU XUẤT", "Từ ngày 01/06/2023 đến ngày 31/03/2024")
+                          Assert.Contains("|Tổng tiền|0000002|05/03/2024|2|Quán Hai|Đà Nẵng|Công nợ|" & N0(1500) & "|Tổng cộng|" & N0(1500) & "|", chu)
                           f.Close()
                       End Sub)
     End Sub
@@ -188,6 +197,9 @@ Public Class ThongKeTests
                           f.dTuThang.EditValue = New Date(2024, 3, 10)
                           f.dDenThang.EditValue = New Date(2024, 6, 2)
                           Assert.Equal("2:4000 | 3:4000 {0000003=3000,0000004=1000} | 3:4000 {Xe Hai: 75C-222=3000,Xe Một: 75C-111=1000} | 3:25:0:4000", Xem(f))
+                          f.dTuThang.EditValue = New Date(2023, 6, 1)
+                          f.dDenThang.EditValue = New Date(2024, 3, 31)
+                          Assert.Equal("3:6500 | 5:6500 {0000001=2000,0000002=1500,0000003=3000} | 5:6500 {Xe Hai: 75C-222=4500,Xe Một: 75C-111=2000} | 5:35:2:6500", Xem(f))
                           f.cobLoai.Text = "Quý"
                           f.cobQuy.Text = "2"
                           f.dNam.EditValue = New Date(2024, 1, 1)
@@ -199,6 +211,9 @@ Public Class ThongKeTests
                           Assert.Equal("1:700 | 1:700 {0000006=700} | 1:700 {Xe Một: 75C-111=700} | 1:7:0:700", Xem(f))
                           f.dNam.EditValue = New Date(2024, 1, 1)
                           Assert.Equal("5:8000 | 7:8000 {0000001=2000,0000002=1500,0000003=3000,0000004=1000,0000005=500} | 7:8000 {Xe Hai: 75C-222=4500,Xe Một: 75C-111=3500} | 7:50:2:8000", Xem(f))
+                          ' each Xem shows one total a group, not one more
+                          Assert.Single(f.GridView2.GroupSummary)
+                          Assert.Single(f.GridView4.GroupSummary)
                           f.Close()
                       End Sub)
     End Sub
@@ -226,6 +241,11 @@ Public Class ThongKeTests
                           ' a truck narrows the printout too
                           f.cobXeTai.Text = "Xe Một"
                           chu = InTab(f.XtraTabControl1, f.cmdIn, 0, GetType(rpThongKePhieuGiaoHang), "THỐNG KÊ XE GIAO HÀNG", "Tháng 03/2024")
+                          Assert.Contains("|Tổng tiền|0000001|05/03/2024|Xe Một: 75C-111|1|Quán Một|" & N0(2000) & "|Tổng cộng|" & N0(2000) & "|", chu)
+                          f.cobLoai.Text = "Giai đoạn"
+                          f.dTuThang.EditValue = New Date(2023, 6, 1)
+                          f.dDenThang.EditValue = New Date(2024, 3, 31)
+                          chu = InTab(f.XtraTabControl1, f.cmdIn, 0, GetType(rpThongKePhieuGiaoHang), "THỐNG KÊ XE GIAO HÀNG", "Từ tháng 01/06/2023 đến tháng 31/03/2024")
                           Assert.Contains("|Tổng tiền|0000001|05/03/2024|Xe Một: 75C-111|1|Quán Một|" & N0(2000) & "|Tổng cộng|" & N0(2000) & "|", chu)
                           f.Close()
                       End Sub)

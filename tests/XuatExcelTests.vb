@@ -33,7 +33,15 @@ Public Class XuatExcelTests
                           x.Show()
                           x.dNgay.EditValue = New Date(2024, 3, 5)
                           x.cmdXem.PerformClick()
-                          SoVoiLuoi(XuatRaTep(x, x.SaveFileDialog1, x.cmdExcel), "THỐNG KÊ PHIẾU XUẤT HÀNG", x.GridView1)
+                          Dim vanHoa = Threading.Thread.CurrentThread.CurrentCulture
+                          Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("vi-VN")
+                          Try
+                              SoVoiLuoi(XuatRaTep(x, x.SaveFileDialog1, x.cmdExcel), "THỐNG KÊ PHIẾU XUẤT HÀNG", x.GridView1)
+                              ' the automation runs in en-US, then the user's culture comes back
+                              Assert.Equal("vi-VN", CultureInfo.CurrentCulture.Name)
+                          Finally
+                              Threading.Thread.CurrentThread.CurrentCulture = vanHoa
+                          End Try
                           x.Close()
                           Dim g As New frmThongKeGiaoHang
                           g.Show()
