@@ -167,7 +167,6 @@ Partial Public Class frmPhieuXuat
         txtMaMH.Text = ""
         txtTenMH.Text = ""
         txtDVT.Text = ""
-        txtDVT.Text = ""
         txtDonGia.Text = ""
         txtSL.Text = ""
         txtTT.Text = ""

@@ -6,15 +6,14 @@ Partial Public Class frmPhieuXuat
     Inherits System.Windows.Forms.Form
 
     Private Sub LoadPhieuGiaoHang()
-        Dim dt As New ClsDuLieu
+        Dim dl As New ClsDuLieu
         Dim i As Integer
         Dim sql As String
         Dim dNgay As String
         Dim Ngay, Thang As String
         Dim dReader As SqlDataReader
-        Dim Id, MaHang, TenHang, KhachHang, Diachi As String
+        Dim KhachHang As String
         Dim TongTien As Double
-        Dim gt, sql1 As String
         Dim quatang As String
 
         ' Day and month are padded to two digits and joined month first, so the text matches SQL
@@ -60,8 +59,6 @@ Partial Public Class frmPhieuXuat
         GridView3.Columns(3).DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
         GridView3.Columns(4).DisplayFormat.FormatString = "n0"
         GridView3.Columns(4).DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
-        GridView3.Columns(4).DisplayFormat.FormatString = "n0"
-        GridView3.Columns(4).DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
         GridView3.Columns(5).DisplayFormat.FormatString = "n2"
         GridView3.Columns(5).DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
         GridView3.Columns(6).DisplayFormat.FormatString = "n0"
@@ -89,7 +86,7 @@ Partial Public Class frmPhieuXuat
                 & "GROUP BY kh.tenkh, px.taixe, px.nhanvien, px.gomno, dbo.tbl_mathang.tenmh, " _
                 & "kh.makh, px.tangqua, px.tongtien, kh.diachi ORDER BY CONVERT(int, kh.makh)"
 
-        dReader = dt.ExeCuteReader(sql)
+        dReader = dl.ExeCuteReader(sql)
         i = 0
 
         txtKH.Text = ""
@@ -323,13 +320,13 @@ Partial Public Class frmPhieuXuat
     End Sub
 
     Private Sub LoadMacDinh()
-        Dim dt As New ClsDuLieu
+        Dim dl As New ClsDuLieu
         Dim dReader As SqlDataReader
         Dim sql As String
 
         sql = "select makh,tenkh from tbl_khachhang where macdinh=1"
 
-        dReader = dt.ExeCuteReader(sql)
+        dReader = dl.ExeCuteReader(sql)
         ' Only the first customer marked macdinh=1 is used. If none is marked, the customer fields
         ' are left empty.
         If dReader.Read() Then
@@ -358,11 +355,11 @@ Partial Public Class frmPhieuXuat
         ' Loading id 0 empties the detail grid for the new note.
         LoadCTP(0)
 
-        Dim dt As New ClsDuLieu
+        Dim dl As New ClsDuLieu
         ' The id and note number come from next-value helpers when the form opens, before anything
         ' is saved.
-        txtID.Text = dt.NextIdNum("tbl_phieuxuat", "id")
-        txtSoPhieu.Text = dt.NextId("tbl_phieuxuat", "sophieu", 7)
+        txtID.Text = dl.NextIdNum("tbl_phieuxuat", "id")
+        txtSoPhieu.Text = dl.NextId("tbl_phieuxuat", "sophieu", 7)
         LoadMacDinh()
         ' This runs after the defaults are set and uses the truck, trip and date already shown in
         ' the form.

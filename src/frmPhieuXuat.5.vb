@@ -70,8 +70,7 @@ Partial Public Class frmPhieuXuat
                 sql = "select tangqua from tbl_phieuxuat where tangqua<>'' and makh=N'" & Replace(txtMaKH.Text, "'", "''") & "' and nam=" & dNgayLap.DateTime.Year
                 dr_tangqua = cls.ExeCuteReader(sql)
                 If dr_tangqua.Read Then
-                    ' 6 is the value of MsgBoxResult.Yes.
-                    If 6 = MsgBox("Trong năm: " & dNgayLap.DateTime.Year & " khách hàng này đã có tặng quà rồi, bạn muốn tiếp tục không?", MsgBoxStyle.YesNo) Then
+                    If MsgBoxResult.Yes = MsgBox("Trong năm: " & dNgayLap.DateTime.Year & " khách hàng này đã có tặng quà rồi, bạn muốn tiếp tục không?", MsgBoxStyle.YesNo) Then
                         dr_tangqua.Close()
                     Else
                         dr_tangqua.Close()
@@ -83,7 +82,6 @@ Partial Public Class frmPhieuXuat
                 End If
             End If
             'het khu van de kiem tra
-            dr.Close()
             nhanflash = "Đang thực hiện..."
             frmFlash.Show()
             ' Lets the progress form paint before the blocking database calls run.
@@ -104,7 +102,6 @@ Partial Public Class frmPhieuXuat
                 dongiacu = GridView2.GetRowCellValue(i, "Đơn giá")
                 slcu = GridView2.GetRowCellValue(i, "SL")
                 ttpx = GridView2.GetRowCellValue(i, "Thành tiền")
-                id = Val(GridView2.GetRowCellValue(i, "ID"))
                 ' A line with KM = 1 is stored with an amount of 0, whatever the grid shows.
                 If GridView2.GetRowCellValue(i, "KM") = 1 Then ttpx = 0
                 ' Line numbers are stored starting at 1, in grid order.
@@ -150,7 +147,7 @@ Partial Public Class frmPhieuXuat
                 sql = "select tangqua from tbl_phieuxuat where tangqua<>''and sophieu<>N'" & Replace(txtSoPhieu.Text, "'", "''") & "' and makh=N'" & Replace(txtMaKH.Text, "'", "''") & "' and nam=" & dNgayLap.DateTime.Year
                 dr_tangqua = cls.ExeCuteReader(sql)
                 If dr_tangqua.Read Then
-                    If 6 = MsgBox("Trong năm: " & dNgayLap.DateTime.Year & " khách hàng đã có tặng quà rồi, bạn muốn tiếp tục không?", MsgBoxStyle.YesNo) Then
+                    If MsgBoxResult.Yes = MsgBox("Trong năm: " & dNgayLap.DateTime.Year & " khách hàng đã có tặng quà rồi, bạn muốn tiếp tục không?", MsgBoxStyle.YesNo) Then
                         dr_tangqua.Close()
                     Else
                         dr_tangqua.Close()

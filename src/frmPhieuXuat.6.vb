@@ -1,4 +1,3 @@
-Imports clsduLieu.ClsDuLieu
 Partial Public Class frmPhieuXuat
     Inherits System.Windows.Forms.Form
 
@@ -13,10 +12,10 @@ Partial Public Class frmPhieuXuat
                 ' else branch falls back to the first row.
                 If indext >= 0 Then
                     txtSoPhieu.Text = GridView1.GetRowCellValue(indext, "Số phiếu")
-                    ' Val turns a blank or non-numeric ID into 0, so CInt on the next line always
-                    ' gets a number.
+                    ' Val turns a blank or non-numeric ID into 0, so the next line always gets a
+                    ' number.
                     txtID.Text = Val(GridView1.GetRowCellValue(indext, "ID"))
-                    idsua = CInt(txtID.Text)
+                    idsua = txtID.Text
                     dNgayLap.EditValue = GridView1.GetRowCellValue(indext, "Ngày lập")
                     txtMaKH.Text = GridView1.GetRowCellValue(indext, "makh")
                     makhs = txtMaKH.Text
@@ -40,7 +39,7 @@ Partial Public Class frmPhieuXuat
                     indext = 0
                     txtSoPhieu.Text = GridView1.GetRowCellValue(indext, "Số phiếu")
                     txtID.Text = Val(GridView1.GetRowCellValue(indext, "ID"))
-                    idsua = CInt(txtID.Text)
+                    idsua = txtID.Text
                     dNgayLap.EditValue = GridView1.GetRowCellValue(indext, "Ngày lập")
                     txtMaKH.Text = GridView1.GetRowCellValue(indext, "makh")
                     makhs = txtMaKH.Text
@@ -60,8 +59,8 @@ Partial Public Class frmPhieuXuat
             End If
         Else
             Dim TT, sol, dg As Double
-            Dim dvt, mamh As String
-            Dim id, i As Integer
+            Dim mamh As String
+            Dim i As Integer
 
             ' Snapshot of the slip before editing; line items are appended inside the " [" opened
             ' here and closed after the loop.
@@ -70,11 +69,9 @@ Partial Public Class frmPhieuXuat
             ' With no line items the loop does not run and the snapshot ends in "[]".
             For i = 0 To GridView2.RowCount - 1
                 mamh = GridView2.GetRowCellValue(i, "Mã MH")
-                dvt = GridView2.GetRowCellValue(i, "ĐVT")
                 dg = GridView2.GetRowCellValue(i, "Đơn giá")
                 sol = GridView2.GetRowCellValue(i, "SL")
                 TT = GridView2.GetRowCellValue(i, "Thành tiền")
-                id = Val(GridView2.GetRowCellValue(i, "ID"))
                 strcapnhatcu = strcapnhatcu & " Mã MH: " & mamh & "; SL: " & sol & "; giá: " & dg & "; thành tiền: " & TT
             Next
             strcapnhatcu = strcapnhatcu & "]"
@@ -131,7 +128,7 @@ Partial Public Class frmPhieuXuat
                 If indext >= 0 Then
                     txtSoPhieu.Text = GridView1.GetRowCellValue(indext, "Số phiếu")
                     txtID.Text = Val(GridView1.GetRowCellValue(indext, "ID"))
-                    idsua = CInt(txtID.Text)
+                    idsua = txtID.Text
                     dNgayLap.EditValue = GridView1.GetRowCellValue(indext, "Ngày lập")
                     txtMaKH.Text = GridView1.GetRowCellValue(indext, "makh")
                     makhs = txtMaKH.Text
@@ -153,7 +150,7 @@ Partial Public Class frmPhieuXuat
                     indext = 0
                     txtSoPhieu.Text = GridView1.GetRowCellValue(indext, "Số phiếu")
                     txtID.Text = Val(GridView1.GetRowCellValue(indext, "ID"))
-                    idsua = CInt(txtID.Text)
+                    idsua = txtID.Text
                     dNgayLap.EditValue = GridView1.GetRowCellValue(indext, "Ngày lập")
                     txtMaKH.Text = GridView1.GetRowCellValue(indext, "makh")
                     makhs = txtMaKH.Text
@@ -176,19 +173,17 @@ Partial Public Class frmPhieuXuat
             If MsgBoxResult.Yes = MsgBox("Bạn có chắc xóa hóa đơn này không?", MsgBoxStyle.YesNo) Then
                 Dim db As New ClsDuLieu
                 Dim TT, sol, dg As Double
-                Dim dvt, mamh As String
-                Dim id, i As Integer
+                Dim mamh As String
+                Dim i As Integer
                 ' The old contents are captured from the form and grid before the delete, because
                 ' they are gone afterwards.
                 strcapnhatcu = "Số phiếu: " & txtSoPhieu.Text & "; ngày lập: " & dNgayLap.Text & "; Mã KH: " & txtMaKH.Text & "; HTTT: " & cobHTTT.Text & "; Tổng tiền: " & Replace(GridView2.Columns(5).SummaryItem.SummaryValue, ",", ".") & "; Tháng: " & dNgayLap.DateTime.Month & "; Năm: " & dNgayLap.DateTime.Year & " ["
 
                 For i = 0 To GridView2.RowCount - 1
                     mamh = GridView2.GetRowCellValue(i, "Mã MH")
-                    dvt = GridView2.GetRowCellValue(i, "ĐVT")
                     dg = GridView2.GetRowCellValue(i, "Đơn giá")
                     sol = GridView2.GetRowCellValue(i, "SL")
                     TT = GridView2.GetRowCellValue(i, "Thành tiền")
-                    id = Val(GridView2.GetRowCellValue(i, "ID"))
                     strcapnhatcu = strcapnhatcu & " Mã MH: " & mamh & "; SL: " & sol & "; giá: " & dg & "; thành tiền: " & TT
                 Next
                 strcapnhatcu = strcapnhatcu & "]"
@@ -219,7 +214,7 @@ Partial Public Class frmPhieuXuat
                     If indext >= GridView1.RowCount Then indext = indext - 1
                     txtSoPhieu.Text = GridView1.GetRowCellValue(indext, "Số phiếu")
                     txtID.Text = Val(GridView1.GetRowCellValue(indext, "ID"))
-                    idsua = CInt(txtID.Text)
+                    idsua = txtID.Text
                     dNgayLap.EditValue = GridView1.GetRowCellValue(indext, "Ngày lập")
                     txtMaKH.Text = GridView1.GetRowCellValue(indext, "makh")
                     makhs = txtMaKH.Text
@@ -243,11 +238,9 @@ Partial Public Class frmPhieuXuat
 
                     For i = 0 To GridView2.RowCount - 1
                         mamh = GridView2.GetRowCellValue(i, "Mã MH")
-                        dvt = GridView2.GetRowCellValue(i, "ĐVT")
                         dg = GridView2.GetRowCellValue(i, "Đơn giá")
                         sol = GridView2.GetRowCellValue(i, "SL")
                         TT = GridView2.GetRowCellValue(i, "Thành tiền")
-                        id = Val(GridView2.GetRowCellValue(i, "ID"))
                         strcapnhatcu = strcapnhatcu & " Mã MH: " & mamh & "; SL: " & sol & "; giá: " & dg & "; thành tiền: " & TT
                     Next
 

@@ -12,23 +12,23 @@ Partial Public Class frmPhieuXuat
         ' overwrite the header fields. Negative handles such as group rows are ignored.
         If GridView1.FocusedRowHandle >= 0 And cmdMoi.Enabled = True Then
             indext = GridView1.FocusedRowHandle
-            txtSoPhieu.Text = CStr(GridView1.GetRowCellValue(indext, "Số phiếu"))
+            txtSoPhieu.Text = GridView1.GetRowCellValue(indext, "Số phiếu")
             txtID.Text = Val(GridView1.GetRowCellValue(indext, "ID"))
-            idsua = CInt(txtID.Text)
+            idsua = txtID.Text
 
             dNgayLap.EditValue = GridView1.GetRowCellValue(indext, "Ngày lập")
-            txtMaKH.Text = CStr(GridView1.GetRowCellValue(indext, "makh"))
+            txtMaKH.Text = GridView1.GetRowCellValue(indext, "makh")
             makhs = txtMaKH.Text
-            cobHTTT.Text = CStr(GridView1.GetRowCellValue(indext, "Hình thức TT"))
+            cobHTTT.Text = GridView1.GetRowCellValue(indext, "Hình thức TT")
             chkBL.Checked = GridView1.GetRowCellValue(indext, "BL")
-            txtTangQua.Text = CStr(GridView1.GetRowCellValue(indext, "Tặng quà"))
-            cobTenXe.Text = CStr(GridView1.GetRowCellValue(indext, "Xe tải"))
-            tenxe = CStr(GridView1.GetRowCellValue(indext, "Xe tải"))
-            cobSoChuyen.Text = CStr(GridView1.GetRowCellValue(indext, "Chuyến"))
+            txtTangQua.Text = GridView1.GetRowCellValue(indext, "Tặng quà")
+            cobTenXe.Text = GridView1.GetRowCellValue(indext, "Xe tải")
+            tenxe = GridView1.GetRowCellValue(indext, "Xe tải")
+            cobSoChuyen.Text = GridView1.GetRowCellValue(indext, "Chuyến")
             sochuyen = GridView1.GetRowCellValue(indext, "Chuyến")
-            txtTaiXe.Text = CStr(GridView1.GetRowCellValue(indext, "Tài xế"))
-            txtNhanVien.Text = CStr(GridView1.GetRowCellValue(indext, "Nhân viên"))
-            txtGomNo.Text = CStr(GridView1.GetRowCellValue(indext, "Gom nợ"))
+            txtTaiXe.Text = GridView1.GetRowCellValue(indext, "Tài xế")
+            txtNhanVien.Text = GridView1.GetRowCellValue(indext, "Nhân viên")
+            txtGomNo.Text = GridView1.GetRowCellValue(indext, "Gom nợ")
 
             MoButtonP(True, False, False, True, True, True)
             LoadCTP(Val(txtID.EditValue))
@@ -43,23 +43,23 @@ Partial Public Class frmPhieuXuat
             Handles GridView1.RowClick
         If GridView1.FocusedRowHandle >= 0 And cmdMoi.Enabled = True Then
             indext = GridView1.FocusedRowHandle
-            txtSoPhieu.Text = CStr(GridView1.GetRowCellValue(indext, "Số phiếu"))
+            txtSoPhieu.Text = GridView1.GetRowCellValue(indext, "Số phiếu")
             txtID.Text = Val(GridView1.GetRowCellValue(indext, "ID"))
-            idsua = CInt(txtID.Text)
+            idsua = txtID.Text
 
             dNgayLap.EditValue = GridView1.GetRowCellValue(indext, "Ngày lập")
-            txtMaKH.Text = CStr(GridView1.GetRowCellValue(indext, "makh"))
+            txtMaKH.Text = GridView1.GetRowCellValue(indext, "makh")
             makhs = txtMaKH.Text
-            cobHTTT.Text = CStr(GridView1.GetRowCellValue(indext, "Hình thức TT"))
+            cobHTTT.Text = GridView1.GetRowCellValue(indext, "Hình thức TT")
             chkBL.Checked = GridView1.GetRowCellValue(indext, "BL")
-            txtTangQua.Text = CStr(GridView1.GetRowCellValue(indext, "Tặng quà"))
-            cobTenXe.Text = CStr(GridView1.GetRowCellValue(indext, "Xe tải"))
-            tenxe = CStr(GridView1.GetRowCellValue(indext, "Xe tải"))
-            cobSoChuyen.Text = CStr(GridView1.GetRowCellValue(indext, "Chuyến"))
+            txtTangQua.Text = GridView1.GetRowCellValue(indext, "Tặng quà")
+            cobTenXe.Text = GridView1.GetRowCellValue(indext, "Xe tải")
+            tenxe = GridView1.GetRowCellValue(indext, "Xe tải")
+            cobSoChuyen.Text = GridView1.GetRowCellValue(indext, "Chuyến")
             sochuyen = GridView1.GetRowCellValue(indext, "Chuyến")
-            txtTaiXe.Text = CStr(GridView1.GetRowCellValue(indext, "Tài xế"))
-            txtNhanVien.Text = CStr(GridView1.GetRowCellValue(indext, "Nhân viên"))
-            txtGomNo.Text = CStr(GridView1.GetRowCellValue(indext, "Gom nợ"))
+            txtTaiXe.Text = GridView1.GetRowCellValue(indext, "Tài xế")
+            txtNhanVien.Text = GridView1.GetRowCellValue(indext, "Nhân viên")
+            txtGomNo.Text = GridView1.GetRowCellValue(indext, "Gom nợ")
 
             MoButtonP(True, False, False, True, True, True)
             LoadCTP(Val(txtID.EditValue))
@@ -418,7 +418,6 @@ Partial Public Class frmPhieuXuat
             GridView2.SetRowCellValue(idx, GridView2.Columns(5), tt)
             GridView2.SetRowCellValue(idx, GridView2.Columns(6), chkKhuyenMai.CheckState)
 
-            GridView2.UpdateCurrentRow()
             GridView2.UpdateCurrentRow()
             ' This refreshes the footer totals so they include the line just added.
             GridView2.UpdateSummary()

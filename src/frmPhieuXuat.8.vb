@@ -40,7 +40,6 @@ Partial Public Class frmPhieuXuat
             End If
             ' luu du lieu vao TBL_nhatky
             Dim clsdl As New ClsDuLieu
-            Dim slq As Integer = Val(txtSL.EditValue)
             ' The log row is written before the grid changes. mamhs, sls and idsuact still hold
             ' the values captured at the last row click, so the entry records both the old and the
             ' new item.
@@ -198,7 +197,7 @@ Partial Public Class frmPhieuXuat
         Dim cls As New ClsDuLieu
 
         Dim sqlstr, ngaylap, ngay, thang As String
-        Dim drsdbf As SqlDataReader
+        Dim dr As SqlDataReader
         ' Dig khi ngay < 10 them 0 phia truoc
         If dNgayLap.DateTime.Day < 10 Then
             ngay = "0" & dNgayLap.DateTime.Day
@@ -215,15 +214,15 @@ Partial Public Class frmPhieuXuat
         ngaylap = thang & "/" & ngay & "/" & dNgayLap.DateTime.Year
         ' Doc du lieu lay gom no
         sqlstr = "SELECT gomno FROM tbl_phieuxuat where (maxe = N'" & Replace(cobMaXe.Text, "'", "''") & "') AND (sochuyen=" & Val(cobSoChuyen.Text) & ") AND (CONVERT (VARCHAR(10), ngaylap, 101) = '" & ngaylap & "')"
-        drsdbf = cls.ExeCuteReader(sqlstr)
+        dr = cls.ExeCuteReader(sqlstr)
         ' Only the first matching slip is read. An empty string means no slip exists for this
         ' truck, trip and date.
-        If drsdbf.Read = True Then
-            GomNo = drsdbf.GetString(0)
+        If dr.Read = True Then
+            GomNo = dr.GetString(0)
         Else
             GomNo = ""
         End If
-        drsdbf.Close()
+        dr.Close()
     End Function
 
     Private Sub frmPhieuXuat_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
@@ -295,8 +294,8 @@ Partial Public Class frmPhieuXuat
 
 
             Dim strngay, ngay, thang As String
-            Dim dnst As New DevExpress.DataAccess.ConnectionParameters.MsSqlConnectionParameters(servername, databasename, taikhoankn, matkhaukn, DevExpress.DataAccess.ConnectionParameters.MsSqlAuthorizationType.SqlServer)
-            Dim sqlDs As New DevExpress.DataAccess.Sql.SqlDataSource(dnst)
+            Dim connectionParameters As New DevExpress.DataAccess.ConnectionParameters.MsSqlConnectionParameters(servername, databasename, taikhoankn, matkhaukn, DevExpress.DataAccess.ConnectionParameters.MsSqlAuthorizationType.SqlServer)
+            Dim sqlDs As New DevExpress.DataAccess.Sql.SqlDataSource(connectionParameters)
 
             Dim sqlQuery1 As New DevExpress.DataAccess.Sql.CustomSqlQuery
             sqlQuery1.Name = "CustomSqlQuery"

@@ -18,8 +18,6 @@ Partial Public Class frmPhieuXuat
         Dim objrp As New rpPhieuXuatA5TL  ' this is the report design
         Dim cls As ClsDuLieu
         cls = New ClsDuLieu
-        Dim strSQL As String
-        strSQL = ""
         objrp.lblTuaDe.Text = "HOÁ ĐƠN BÁN HÀNG"
         Dim str As String
         ' Doubling single quotes keeps an apostrophe in the customer code from ending the SQL
@@ -47,7 +45,6 @@ Partial Public Class frmPhieuXuat
         ' The query below returns every slip, so this filter limits the report to the selected ID.
         ' Val gives 0 for non-numeric text.
         objrp.FilterString = "[ID]=" & Val(Me.txtID.Text)
-        Dim tongsotien As String = Math.Round(Me.GridView2.Columns(5).SummaryItem.SummaryValue, 0)
         ' Day and month are not zero-padded, so the fifth day prints as "5", not "05".
         objrp.lblNgaylap.Text = ts_diadanh & ", ngày " & dNgayLap.DateTime.Day & " tháng " & dNgayLap.DateTime.Month & " năm " & dNgayLap.DateTime.Year
         Dim connectionParameters As MsSqlConnectionParameters = New MsSqlConnectionParameters(servername, databasename, taikhoankn, matkhaukn, MsSqlAuthorizationType.SqlServer)

@@ -67,11 +67,10 @@ Partial Public Class frmPhieuXuat
     ''' False and Integers 0. Code reading one early sees Nothing, not an empty string.
     ''' </summary>
     Dim strcapnhatcu, strcapnhatmoi As String
-    Dim moi, sua, moict As Boolean
+    Dim moi, sua As Boolean
     Dim indext, idsua As Integer
-    Dim number As Boolean
     Dim indextct, idsuact As Integer
-    Dim mamhs, mamhcu, mahtcu As String
+    Dim mamhs, mamhcu As String
     Dim sls As Integer
     ''' <summary>
     ''' These are public fields rather than properties, so another form holding this instance can
