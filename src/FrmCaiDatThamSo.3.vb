@@ -70,9 +70,9 @@ Partial Public Class frmCaiDatThamSo
         ts_taikhoanhd = txtTKHD.Text
         ' The global holds the output of f.Encrypt, and that is what goes into matkhauhd. The
         ' field text itself is never stored.
-        ts_matkhauhd = f.Encrypt((txtMKHD.Text))
+        ts_matkhauhd = f.Encrypt(txtMKHD.Text)
         ts_taikhoanph = txtTKPH.Text
-        ts_matkhauph = f.Encrypt((txtMKPH.Text))
+        ts_matkhauph = f.Encrypt(txtMKPH.Text)
         ts_servicepublish = txtServicepublish.Text
         ts_serviceprotalcal = txtServiceProtalcal.Text
         ts_servicebusiness = txtServiceBusiness.Text
@@ -99,11 +99,11 @@ Partial Public Class frmCaiDatThamSo
         ' The colour is kept as decimal "A,R,G,B", e.g. opaque white is "255,255,255,255". The
         ' same string goes into the colorgrid column, and it holds only digits and commas, so it
         ' is not quoted through sqlText.
-        Dim str1 As String = pMauGrid.Color.A & "," & pMauGrid.Color.R & "," & pMauGrid.Color.G & "," & pMauGrid.Color.B
-        ts_colorGrid = f.GetColor(str1)
-        Dim str2 As String = pMauText.Color.A & "," & pMauText.Color.R & "," & pMauText.Color.G & "," & pMauText.Color.B
-        ts_colorText = f.GetColor(str2)
-        ts_phantramviewrp = (txtPTrp.EditValue)
+        Dim strMauGrid As String = pMauGrid.Color.A & "," & pMauGrid.Color.R & "," & pMauGrid.Color.G & "," & pMauGrid.Color.B
+        ts_colorGrid = f.GetColor(strMauGrid)
+        Dim strMauText As String = pMauText.Color.A & "," & pMauText.Color.R & "," & pMauText.Color.G & "," & pMauText.Color.B
+        ts_colorText = f.GetColor(strMauText)
+        ts_phantramviewrp = txtPTrp.EditValue
         ts_sole = Val(txtSole.EditValue)
         ts_lenmamh = Val(txtLenMaMH.Text)
         ts_dinhdangvb = cobDinhdang.Text
@@ -185,7 +185,7 @@ Partial Public Class frmCaiDatThamSo
    "',duongdanhinhnen=N'" & sqlText(ts_pathbackground) & "',fontname=N'" & sqlText(ts_fontName) & _
    "',fontsize=" & sqlNumber(ts_fontsize) & ",fontnamerp=N'" & sqlText(ts_fontNamerp) & _
    "',fontsizerp=" & sqlNumber(ts_fontsizerp) & ",logo=N'" & sqlText(ts_pathlogo) & _
-   "',colortext=N'" & str2 & "',colorgrid=N'" & str1 & _
+   "',colortext=N'" & strMauText & "',colorgrid=N'" & strMauGrid & _
    "',phantramviewrp=" & sqlNumber(ts_phantramviewrp) & ",sole=" & ts_sole & _
    ",lenmamh=" & ts_lenmamh & ",dinhdangvb=N'" & sqlText(ts_dinhdangvb) & _
    "',kieusort=N'" & sqlText(ts_kieusort) & "',pathsaoluu=N'" & sqlText(ts_pathsaoluu) & _
@@ -194,7 +194,7 @@ Partial Public Class frmCaiDatThamSo
    ",trukhohang=" & ts_trukhohang & ",trukhohd=" & ts_trukhohd & _
    ",nhapsolo=" & ts_bbnhapsolo & ",nhaphandung=" & ts_bbnhaphandung & _
    ",chophepnhapngay=" & ts_chopepnhapngay & ",nhapgia=" & ts_nhapgia & _
-   ",dangnhap=" & ts_dangnhap & "" & ",tinhsolamtron=" & ts_tinhsolamtron & _
+   ",dangnhap=" & ts_dangnhap & ",tinhsolamtron=" & ts_tinhsolamtron & _
    ",tinhgiaxuat=" & ts_tinhgiaxuat & ",rangbuottienmat=" & ts_rangbuottienmat & ",sdhddt=" & ts_sdhddt
 
         Else
@@ -209,7 +209,7 @@ Partial Public Class frmCaiDatThamSo
    sqlText(ts_khhd) & "',N'" & sqlText(ts_pathbackground) & _
    "',N'" & sqlText(ts_fontName) & "'," & sqlNumber(ts_fontsize) & _
    ",N'" & sqlText(ts_fontNamerp) & "'," & sqlNumber(ts_fontsizerp) & ",N'" & sqlText(ts_pathlogo) & _
-   "',N'" & str2 & "',N'" & str1 & _
+   "',N'" & strMauText & "',N'" & strMauGrid & _
    "'," & sqlNumber(ts_phantramviewrp) & "," & ts_sole & _
    "," & ts_lenmamh & ",N'" & sqlText(ts_dinhdangvb) & _
    "',N'" & sqlText(ts_kieusort) & "',N'" & sqlText(ts_pathsaoluu) & _

@@ -29,7 +29,7 @@ Partial Public Class frmCaiDatThamSo
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Dim number As Boolean
+    Dim nonNumberEntered As Boolean
     Dim strcapnhatcu As String
     Dim strcapnhatmoi As String
 
@@ -46,19 +46,19 @@ Partial Public Class frmCaiDatThamSo
 
     'Enter chuyển sang ô kế tiếp; độ dài mã, phần trăm và số lẻ chỉ nhận chữ số
     Private Sub ONhap_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtTenDV.KeyDown, txtDiachi.KeyDown, txtDienthoai.KeyDown, txtDiadanh.KeyDown, txtMST.KeyDown, txtSoTK.KeyDown, txtTenBH.KeyDown, txtTenTT.KeyDown, txtTKHD.KeyDown, txtMKHD.KeyDown, txtTKPH.KeyDown, txtMKPH.KeyDown, txtServicepublish.KeyDown, txtServiceProtalcal.KeyDown, txtServiceBusiness.KeyDown, txtChuKS.KeyDown, txtMauHD.KeyDown, txtKHHD.KeyDown, pathHinhnen.KeyDown, btFontHT.KeyDown, btFontRP.KeyDown, pathHinhlogo.KeyDown, pMauText.KeyDown, pMauGrid.KeyDown, txtPTrp.KeyDown, txtSole.KeyDown, txtLenMaMH.KeyDown, cobDinhdang.KeyDown, cobKieusort.KeyDown, pathSaoluu.KeyDown, chkHienMST.KeyDown, chkHienSTK.KeyDown, chkHTBH.KeyDown, chkHTTT.KeyDown, chkTrukhohang.KeyDown, chkTrukhoHD.KeyDown, chkNhapSoLo.KeyDown, chkNhapHanDung.KeyDown, chkChonNgayNX.KeyDown, chkNhapgia.KeyDown, chkDangnhap.KeyDown, chkTinhtruoc.KeyDown, chkTinhsau.KeyDown, chkXuatChuavat.KeyDown, chkXuatCoVat.KeyDown, chkRangBuotTienMat.KeyDown, chkHDDT.KeyDown
-        number = False
+        nonNumberEntered = False
         If e.KeyCode = Keys.Enter Then
             Me.SelectNextControl(sender, True, True, True, True)
         ElseIf (sender Is txtLenMaMH Or sender Is txtPTrp Or sender Is txtSole) And e.KeyCode <> Keys.Back And e.KeyCode <> Keys.Delete Then
-            ' Keys 48-57 are the top-row digits and 96-105 the keypad digits.
-            number = Not ((e.KeyCode >= 48 And e.KeyCode <= 57) Or (e.KeyCode >= 96 And e.KeyCode <= 105))
+            ' Keys D0-D9 are the top-row digits and NumPad0-NumPad9 the keypad digits.
+            nonNumberEntered = Not ((e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9) Or (e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9))
         End If
     End Sub
 
     Private Sub OSo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLenMaMH.KeyPress, txtPTrp.KeyPress, txtSole.KeyPress
-        If number Then
+        If nonNumberEntered Then
             e.Handled = True
-            number = False
+            nonNumberEntered = False
         End If
     End Sub
 

@@ -125,11 +125,10 @@ Public Class frmKhachHang
         nhanflash = "Đang nạp dữ liệu..."
         frmFlash.Show()
         Application.DoEvents()
-        Dim kieusost As String = ts_kieusort
         Dim kieusort, sql As String
         ' ts_kieusort maps "Tăng dần" to ASC and "Giảm dần" to DESC. Any other value appends no
         ' direction, so SQL Server sorts ascending.
-        If kieusost = "Tăng dần" Then kieusort = "ASC" Else If kieusost = "Giảm dần" Then kieusort = "DESC" Else kieusort = ""
+        If ts_kieusort = "Tăng dần" Then kieusort = "ASC" Else If ts_kieusort = "Giảm dần" Then kieusort = "DESC" Else kieusort = ""
         ' The column aliases are the names used by GetRowCellValue and Columns("Tên khách hàng")
         ' throughout this form. The position of each alias also fixes the column indexes used
         ' below, so rename or reorder them together.
@@ -189,7 +188,7 @@ Public Class frmKhachHang
         bienchonloai = ""
     End Sub
     'Sự kiện thoát
-    Private Sub frmNhaCC_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmKhachHang_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             ' While a record is being edited, Escape moves focus to Lưu instead of closing, so
             ' typed values are not dropped by one key press.
@@ -266,7 +265,6 @@ Public Class frmKhachHang
                 End If
                 r1.Close()
             End If
-            rs.Close()
             ' Values are listed without column names, so their order must match the column order
             ' of tbl_khachhang.
             sql = "insert into tbl_khachhang values(N'" & ChuanSQL(txtMaKH.Text) & "',N'" & ChuanSQL(txtTenKH.Text) & "',N'" & ChuanSQL(txtDiaChi.Text) & "',N'" & ChuanSQL(txtDienThoai.Text) & "','" & ChuanSQL(txtFax.Text) & "',N'" & ChuanSQL(txtMail.Text) & "',N'" & ChuanSQL(txtMST.Text) & "','" & ChuanSQL(txtSoTK.Text) & "',N'" & ChuanSQL(txtChuTK.Text) & "',N'" & ChuanSQL(txtNganHang.Text) & "'," & macdinh & ")"
@@ -416,14 +414,13 @@ Public Class frmKhachHang
             End If
             r1.Close()
             If MsgBoxResult.Yes = MsgBox("Bạn có chắc xóa khách hàng này không?", vbYesNo) Then
-                Dim d1 As New ClsDuLieu
                 ' An empty after-value marks the log row as a deletion.
                 strcapnhatmoi = ""
                 strcapnhatcu = "Mã KH: " + txtMaKH.Text + "; Tên KH: " + txtTenKH.Text + "; Địa chỉ: " + txtDiaChi.Text + "; Điện thoại: " + txtDienThoai.Text + "; Fax: " + txtFax.Text + "; Mail: " + txtMail.Text + "; Mã số thuế: " + txtMST.Text + "; Số TK: " + txtSoTK.Text + "; Chủ TK: " + txtChuTK.Text + "; Ngân hàng: " + txtNganHang.Text + "; Mặc định: " & chkMacDinh.CheckState
                 sql = "insert into tbl_nhatky values('" & Now.ToString("MM/dd/yyyy HH:mm:ss") & "','" & ChuanSQL(taikhoan) & "',N'Xóa khách hàng',N'" & ChuanSQL(strcapnhatcu) & "',N'" & ChuanSQL(strcapnhatmoi) & "')"
-                d1.ExeCuteNonquery(sql)
+                d.ExeCuteNonquery(sql)
                 sql = "delete from tbl_khachhang where makh=N'" & ChuanSQL(txtMaKH.Text) & "'"
-                d1.ExeCuteNonquery(sql)
+                d.ExeCuteNonquery(sql)
                 ' The row is removed from the view without reloading. indext then points at the
                 ' following row, or at the previous one when the last row was deleted. For
                 ' example, with 3 rows, deleting handle 2 leaves 2 rows and indext becomes 1. A sort
@@ -499,12 +496,12 @@ Public Class frmKhachHang
     End Sub
     'Hàm vẻ số thứ tự
     Private Sub GridView1_CustomDrawRowIndicator(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowIndicatorCustomDrawEventArgs) Handles GridView1.CustomDrawRowIndicator
-        ' This local indext only holds the row number to draw. Numbers start at 1; negative
-        ' handles such as the auto-filter row keep their default text.
-        Dim indext As Integer = e.RowHandle
-        If indext >= 0 Then
-            indext += 1
-            e.Info.DisplayText = indext.ToString
+        ' Numbers start at 1; negative handles such as the auto-filter row keep their default
+        ' text.
+        Dim rowHandle As Integer = e.RowHandle
+        If rowHandle >= 0 Then
+            rowHandle += 1
+            e.Info.DisplayText = rowHandle.ToString
         End If
     End Sub
     'Hàm hiển thị khi thay đổi dòng chọn

@@ -3,20 +3,17 @@ Imports System.Data.SqlClient
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid.Views.Grid
 Public Class frmMatHang
-    ''' <summary>
-    ''' indext is the grid row handle the edit fields were last filled from. It survives reloads and
-    ''' is clamped in LoadHangHoa.
-    ''' </summary>
     Dim dt_table As New DataTable
     Dim dt_view As New DataView
     Dim dt_adapter As New SqlDataAdapter
     Dim moi As Boolean
     Dim sua As Boolean
+    ''' <summary>
+    ''' indext is the grid row handle the edit fields were last filled from. It survives reloads and
+    ''' is clamped in LoadHangHoa.
+    ''' </summary>
     Dim indext As Integer
-    Dim msg As String
-    Dim solo As String
-    Dim handung As String
-    Dim maloaicu, mansxcu, manuocsxcu As String
+    Dim maloaicu As String
     ''' <summary>
     ''' strcapnhatcu holds the record as it was before an edit or delete, and strcapnhatmoi holds it
     ''' after. Both go into tbl_nhatky as the old and new columns.
@@ -99,30 +96,25 @@ Public Class frmMatHang
     ''' prices save as 0.
     ''' </summary>
     Private Function TextRong() As Boolean
-        Dim tb As Boolean
         If txtMaMH.Text = "" Then
-            tb = True
             MsgBox("Chưa có mã hàng hóa")
             txtMaMH.Focus()
-            Return tb
+            Return True
         End If
         If txtTenMH.Text = "" Then
-            tb = True
             MsgBox("Chưa có tên hàng hóa")
             txtTenMH.Focus()
-            Return tb
+            Return True
         End If
         If txtDVT.Text = "" Then
-            tb = True
             MsgBox("Chưa có đơn vị tính")
             txtDVT.Focus()
-            Return tb
+            Return True
         End If
         If txtMaLoai.Text = "" Then
-            tb = True
             MsgBox("Chưa có mã loại/nhóm")
             txtMaLoai.Focus()
-            Return tb
+            Return True
         End If
         Return False
     End Function
@@ -223,7 +215,7 @@ Public Class frmMatHang
             End If
         End If
     End Sub
-    Private Sub frmKhachHang_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMatHang_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetFont()
         moi = False
         sua = False
@@ -260,15 +252,15 @@ Public Class frmMatHang
         kq = TextRong()
         If kq = True Then Exit Sub
         Dim cls As New ClsDuLieu
-        Dim msg As String
+        Dim strlenh As String
         Dim rd As SqlDataReader
         ' Built before the mode branches. It is only written to the log in the edit branch.
         strcapnhatmoi = "Mã MH: " & txtMaMH.Text & "; tên mh: " & txtTenMH.Text & "; ĐVT: " & _
         txtDVT.Text & "; giá mua: " & Val(txtGiaMuaVao.EditValue) & "; giá bán: " & _
         Val(txtGiaBanRa.EditValue) & "; mã loại: " & txtMaLoai.Text
         If moi = True Then
-            msg = "select mamh from tbl_mathang where mamh=N'" & ChuoiSql(txtMaMH.Text) & "'"
-            rd = cls.ExeCuteReader(msg)
+            strlenh = "select mamh from tbl_mathang where mamh=N'" & ChuoiSql(txtMaMH.Text) & "'"
+            rd = cls.ExeCuteReader(strlenh)
             kq = rd.Read
             ' On a duplicate code, a fresh code is proposed and the save stops while still in add
             ' mode, so the user can just press Save again.
@@ -279,14 +271,13 @@ Public Class frmMatHang
                 Exit Sub
             End If
             rd.Close()
-            rd.Close()
             ' The insert has no column list. The values must follow tbl_mathang's own column
             ' order: code, name, unit, purchase price, sale price, category. Prices go in unquoted
             ' as numbers from Val().
-            msg = "insert into tbl_mathang values(" & "N'" & ChuoiSql(txtMaMH.Text) & "'," & "N'" & _
+            strlenh = "insert into tbl_mathang values(" & "N'" & ChuoiSql(txtMaMH.Text) & "'," & "N'" & _
             ChuoiSql(txtTenMH.Text) & "'," & "N'" & ChuoiSql(txtDVT.Text) & "'," & Val(txtGiaMuaVao.EditValue) & "," & _
             Val(txtGiaBanRa.EditValue) & "," & "N'" & ChuoiSql(txtMaLoai.Text) & "')"
-            cls.ExeCuteNonquery(msg)
+            cls.ExeCuteNonquery(strlenh)
             ' The new row is expected first with a descending sort and last otherwise. RowCount
             ' taken before the reload is the handle of that new last row. For example, with 10
             ' rows the new row is handle 10.
@@ -303,16 +294,16 @@ Public Class frmMatHang
             cmdMoi.Focus()
         End If
         If sua = True Then
-            msg = "update tbl_mathang set tenmh=N'" & ChuoiSql(txtTenMH.Text) & "',dvt=N'" & _
+            strlenh = "update tbl_mathang set tenmh=N'" & ChuoiSql(txtTenMH.Text) & "',dvt=N'" & _
             ChuoiSql(txtDVT.Text) & "',giamuavao=" & Val(txtGiaMuaVao.EditValue) & ",giabanra=" & _
             Val(txtGiaBanRa.EditValue) & ",maloai=N'" & ChuoiSql(txtMaLoai.Text) & "' where mamh=N'" & _
             ChuoiSql(txtMaMH.Text) & "'"
-            cls.ExeCuteNonquery(msg)
+            cls.ExeCuteNonquery(strlenh)
             ' The time is written as MM/dd/yyyy text. strcapnhatcu was captured when Sửa was
             ' pressed, so the log pairs the before and after states of the same code.
-            msg = "insert into tbl_nhatky values(" & "'" & Now.ToString("MM/dd/yyyy HH:mm:ss") & _
+            strlenh = "insert into tbl_nhatky values(" & "'" & Now.ToString("MM/dd/yyyy HH:mm:ss") & _
             "','" & ChuoiSql(taikhoan) & "',N'Cập nhật mặt hàng',N'" & ChuoiSql(strcapnhatcu) & "',N'" & ChuoiSql(strcapnhatmoi) & "')"
-            cls.ExeCuteNonquery(msg)
+            cls.ExeCuteNonquery(strlenh)
             LoadHangHoa()
             MsgBox("Sửa thành công")
             MoText(False)
@@ -393,7 +384,7 @@ Public Class frmMatHang
         End If
         ' Không cho xoá mặt hàng đã dùng trong phiếu bán, kiểm tra mặt hàng xuất hiện trong  phiếu bán hàng
         Dim cls As New ClsDuLieu
-        Dim strlenh, msg As String
+        Dim strlenh As String
         Dim kq As Boolean
         Dim rd As SqlDataReader
         strlenh = "select mamh from tbl_mathang as mh where mamh in (select mamh from tbl_ctpxuat where mamh=N'" & _
@@ -410,8 +401,6 @@ Public Class frmMatHang
         ' asked only after that check passes.
         kq = (MsgBoxResult.Yes = MsgBox("Bạn có chắc xóa hàng hóa này không?", MsgBoxStyle.YesNo))
         If kq = True Then
-            Dim cls1 As New ClsDuLieu
-            Dim strlenh1 As String
             ' An empty new-state string is what marks this log entry as a deletion.
             strcapnhatmoi = ""
             strcapnhatcu = "Mã MH: " & txtMaMH.Text & "; tên mh: " & txtTenMH.Text & "; ĐVT: " & _
@@ -419,12 +408,12 @@ Public Class frmMatHang
             Val(txtGiaBanRa.EditValue) & "; mã loại: " & txtMaLoai.Text
             ' The log row is written before the delete, so it records the product even though the
             ' row is about to disappear.
-            strlenh1 = "insert into tbl_nhatky values(" & "'" & Now.ToString("MM/dd/yyyy HH:mm:ss") & _
+            strlenh = "insert into tbl_nhatky values(" & "'" & Now.ToString("MM/dd/yyyy HH:mm:ss") & _
             "','" & ChuoiSql(taikhoan) & "',N'Xoá mặt hàng',N'" & ChuoiSql(strcapnhatcu) & "',N'" & ChuoiSql(strcapnhatmoi) & "')"
-            cls1.ExeCuteNonquery(strlenh1)
+            cls.ExeCuteNonquery(strlenh)
             'xóa mặt hàng
-            strlenh1 = "delete from tbl_mathang where mamh=N'" & ChuoiSql(txtMaMH.Text) & "'"
-            cls1.ExeCuteNonquery(strlenh1)
+            strlenh = "delete from tbl_mathang where mamh=N'" & ChuoiSql(txtMaMH.Text) & "'"
+            cls.ExeCuteNonquery(strlenh)
             ' The row is removed from the view instead of reloading. If the deleted row was the
             ' last one, indext steps back one. For example, deleting handle 9 of 10 rows leaves 9
             ' rows and shows handle 8. A sort since the fields were filled moves rows to other
@@ -516,7 +505,6 @@ Public Class frmMatHang
             txtGiaBanRa.EditValue = GridView1.GetRowCellValue(indext, "Giá bán ra")
             txtMaLoai.Text = GridView1.GetRowCellValue(indext, "Mã loại")
             MoButton(True, False, False, True, True, True)
-            MoButton(True, False, False, True, True, True)
             If sua = False Then
                 cmdSua.Enabled = True
                 cmdXoa.Enabled = True
@@ -533,7 +521,6 @@ Public Class frmMatHang
             txtGiaMuaVao.EditValue = GridView1.GetRowCellValue(indext, "Giá mua vào")
             txtGiaBanRa.EditValue = GridView1.GetRowCellValue(indext, "Giá bán ra")
             txtMaLoai.Text = GridView1.GetRowCellValue(indext, "Mã loại")
-            MoButton(True, False, False, True, True, True)
             MoButton(True, False, False, True, True, True)
             If sua = False Then
                 cmdSua.Enabled = True
@@ -658,11 +645,9 @@ Public Class frmMatHang
             MsgBox("Không có dữ liệu chọn")
             Exit Sub
         End If
-        Dim as_bienchon As String
-        as_bienchon = bienchon
         ' Only "phieuxuat" copies values out, and the sale price becomes the slip's unit price.
         ' Any other bienchon closes the form without copying anything.
-        Select Case as_bienchon
+        Select Case bienchon
             Case "phieuxuat"
                 frmPhieuXuat.txtMaMH.Text = txtMaMH.Text
                 frmPhieuXuat.txtTenMH.Text = txtTenMH.Text

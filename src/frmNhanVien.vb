@@ -4,10 +4,8 @@ Public Class frmNhanVien
     Dim dt_adapter As New SqlClient.SqlDataAdapter
     Dim moi, sua As Boolean
     Dim indext As Integer
-    Dim number As Boolean
+    Dim nonNumberEntered As Boolean
 
-    Dim taikhoans As String
-    Dim macmcu As String
     Dim strcapnhatcu As String
     Dim strcapnhatmoi As String
 
@@ -104,7 +102,6 @@ Public Class frmNhanVien
         nhanflash = "Đang nạp dữ liệu..."
         frmFlash.Show()
         Application.DoEvents()
-        Dim cl As New ClsDuLieu
         Dim strsort As String
         ' Any other ts_kieusort value leaves the ORDER BY without a direction, which SQL Server
         ' treats as ascending.
@@ -174,7 +171,7 @@ Public Class frmNhanVien
     Private Sub frmNhanVien_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         bienchon = ""
     End Sub
-    Private Sub frmMatHang_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmNhanVien_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview lets the form see Escape first. While a save is pending, Escape moves focus
         ' to Lưu instead of closing and losing the input.
         If e.KeyCode = Keys.Escape Then
@@ -185,7 +182,7 @@ Public Class frmNhanVien
             End If
         End If
     End Sub
-    Private Sub frmKhachHang_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNhanVien_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetFont()
         moi = False
         sua = False
@@ -323,7 +320,6 @@ Public Class frmNhanVien
     End Sub
     Private Sub cmdBoQua_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBoQua.Click
         MoText(False)
-        Dim cl As New ClsDuLieu
         If moi = True Then
             If GridView1.RowCount > 0 Then
                 If indext >= 0 Then
@@ -440,8 +436,6 @@ Public Class frmNhanVien
         End If
     End Sub
     Private Sub cmdSua_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSua.Click
-        Dim cl As New ClsDuLieu
-
         If txtMaNV.Text = "" Then
             MsgBox("Chưa chọn nhân viên")
             If GridView1.RowCount > 0 Then
@@ -489,7 +483,6 @@ Public Class frmNhanVien
         ' cmdMoi is enabled only outside new/edit mode. Moving in the grid therefore never
         ' overwrites inputs that are still being typed.
         If GridView1.FocusedRowHandle >= 0 And cmdMoi.Enabled Then
-            Dim cl As New ClsDuLieu
             indext = GridView1.FocusedRowHandle
             txtMaNV.Text = GridView1.GetRowCellValue(indext, "Mã NV")
             txtHoTen.Text = GridView1.GetRowCellValue(indext, "Họ tên")
@@ -503,7 +496,6 @@ Public Class frmNhanVien
     End Sub
     Private Sub GridView1_RowClick(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowClickEventArgs) Handles GridView1.RowClick
         If GridView1.FocusedRowHandle >= 0 And cmdMoi.Enabled Then
-            Dim cl As New ClsDuLieu
             indext = GridView1.FocusedRowHandle
             txtMaNV.Text = GridView1.GetRowCellValue(indext, "Mã NV")
             txtHoTen.Text = GridView1.GetRowCellValue(indext, "Họ tên")
@@ -532,7 +524,7 @@ Public Class frmNhanVien
     Private Sub txtNS_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNS.KeyDown
         ' KeyDown runs before KeyPress, so this flag decides whether the character that follows is
         ' dropped. It is cleared first so that one rejected key cannot block the next one.
-        number = False
+        nonNumberEntered = False
         If e.KeyCode = Keys.Enter Then
             cobGT.Focus()
         ElseIf e.KeyCode = Keys.Left Then
@@ -540,14 +532,14 @@ Public Class frmNhanVien
                 txtHoTen.Focus()
             End If
         ElseIf e.KeyCode <> Keys.Back And e.KeyCode <> Keys.Delete Then
-            ' Keys 48–57 are the top-row digits and 96–105 the keypad digits. Any other key except
-            ' Back and Delete marks the coming character for rejection.
-            If e.KeyCode < 48 Then
-                number = True
-            ElseIf e.KeyCode > 57 And e.KeyCode < 96 Then
-                number = True
-            ElseIf e.KeyCode > 105 Then
-                number = True
+            ' Keys D0–D9 are the top-row digits and NumPad0–NumPad9 the keypad digits. Any other key
+            ' except Back and Delete marks the coming character for rejection.
+            If e.KeyCode < Keys.D0 Then
+                nonNumberEntered = True
+            ElseIf e.KeyCode > Keys.D9 And e.KeyCode < Keys.NumPad0 Then
+                nonNumberEntered = True
+            ElseIf e.KeyCode > Keys.NumPad9 Then
+                nonNumberEntered = True
             End If
         End If
 
@@ -587,9 +579,9 @@ Public Class frmNhanVien
     Private Sub txtNS_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNS.KeyPress
         ' Consumes the flag set in txtNS_KeyDown and clears it, so only that one character is
         ' dropped.
-        If number Then
+        If nonNumberEntered Then
             e.Handled = True
-            number = False
+            nonNumberEntered = False
         End If
     End Sub
 End Class
