@@ -54,7 +54,7 @@ CREATE TABLE dbo.tbl_mathang (
     stt       int IDENTITY(1,1) NOT NULL
 );
 
--- INSERT order: frmPhieuXuat.5.vb (15 values, id supplied by the program)
+-- INSERT order: frmPhieuXuat.Save.vb (15 values, id supplied by the program)
 CREATE TABLE dbo.tbl_phieuxuat (
     id        int           NOT NULL PRIMARY KEY,
     sophieu   nvarchar(10)  NOT NULL,
@@ -73,8 +73,8 @@ CREATE TABLE dbo.tbl_phieuxuat (
     gomno     nvarchar(100) NOT NULL
 );
 
--- INSERT order: frmPhieuXuat.5.vb (8 values, stt is the line number supplied by the program).
--- Deleting a slip header (frmPhieuXuat.6.vb) removes its lines with it.
+-- INSERT order: frmPhieuXuat.Save.vb (8 values, stt is the line number supplied by the program).
+-- Deleting a slip header (frmPhieuXuat.EditAndDelete.vb) removes its lines with it.
 CREATE TABLE dbo.tbl_ctpxuat (
     id        int           NOT NULL REFERENCES dbo.tbl_phieuxuat(id) ON DELETE CASCADE,
     mamh      nvarchar(15)  NOT NULL,
@@ -96,7 +96,7 @@ CREATE TABLE dbo.tbl_nhatky (
     noidungmoi nvarchar(max) NOT NULL
 );
 
--- One settings row; INSERT order: FrmCaiDatThamSo.3.vb (47 values).
+-- One settings row; INSERT order: frmCaiDatThamSo.SaveSettings.vb (47 values).
 CREATE TABLE dbo.tbl_confighethong (
     tendv                 nvarchar(100) NOT NULL,
     diachidv              nvarchar(100) NOT NULL,
