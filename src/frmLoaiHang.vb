@@ -164,9 +164,8 @@ Public Class frmLoaiHang
         MoText(True)
         XoaText()
         MoButton(False, True, True, False, False, False)
-        Dim d As New ClsDuLieu
         ' The code is proposed here and cannot be typed, because txtMaLoai stays disabled.
-        txtMaLoai.Text = d.NextId2("tbl_loaihang", "maloai")
+        txtMaLoai.Text = dl.NextId2("tbl_loaihang", "maloai")
         txtTenLoai.Focus()
         moi = True
         sua = False
@@ -180,8 +179,7 @@ Public Class frmLoaiHang
         If moi Then
             If dl.CoDong("select maloai from tbl_loaihang where maloai=@maloai", "@maloai", txtMaLoai.Text) Then
                 MsgBox("Loại hàng hóa trùng mã số")
-                Dim d As New ClsDuLieu
-                txtMaLoai.Text = d.NextId2("tbl_loaihang", "maloai")
+                txtMaLoai.Text = dl.NextId2("tbl_loaihang", "maloai")
                 Exit Sub
             End If
             ' Only one category may be the default.

@@ -142,9 +142,8 @@ Public Class frmXeTai
         MoText(True)
         XoaText()
         MoButton(False, True, True, False, False)
-        Dim d As New ClsDuLieu
         ' The code is proposed here and cannot be typed, because txtMaXe stays disabled.
-        txtMaXe.Text = d.NextId2("tbl_xetai", "maxe")
+        txtMaXe.Text = dl.NextId2("tbl_xetai", "maxe")
         txtTenXe.Focus()
         moi = True
         sua = False
@@ -156,8 +155,7 @@ Public Class frmXeTai
         If moi Then
             If dl.CoDong("select maxe from tbl_xetai where maxe=@maxe", "@maxe", txtMaXe.Text) Then
                 MsgBox("Xe tải trùng mã số")
-                Dim d As New ClsDuLieu
-                txtMaXe.Text = d.NextId2("tbl_xetai", "maxe")
+                txtMaXe.Text = dl.NextId2("tbl_xetai", "maxe")
                 Exit Sub
             End If
             dl.ExeCuteNonquery("insert into tbl_xetai(maxe, tenxe, bienso) values(@maxe, @tenxe, @bienso)", "@maxe", txtMaXe.Text, "@tenxe", txtTenXe.Text.Trim, "@bienso", txtBienSo.Text.Trim)

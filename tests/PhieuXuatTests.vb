@@ -30,21 +30,11 @@ Public Class PhieuXuatTests
         Return f
     End Function
 
-    ''' <summary>Raises a control's event the way Windows Forms does (OnKeyDown, OnEnter, OnLeave).</summary>
-    Private Shared Sub Goi(ByVal c As Control, ByVal ten As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(ten, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
-    ''' <summary>Presses a key in a control.</summary>
-    Private Shared Sub Phim(ByVal c As Control, ByVal k As Keys)
-        Goi(c, "OnKeyDown", New KeyEventArgs(k))
-    End Sub
-
     ''' <summary>Types text into an editor and leaves it, so its Enter and Leave handlers run.</summary>
     Private Shared Sub Go(ByVal c As Control, ByVal text As String)
-        Goi(c, "OnEnter", EventArgs.Empty)
+        GoiSuKien(c, "OnEnter", EventArgs.Empty)
         c.Text = text
-        Goi(c, "OnLeave", EventArgs.Empty)
+        GoiSuKien(c, "OnLeave", EventArgs.Empty)
     End Sub
 
     ''' <summary>Clicks a row of a grid: it is focused and RowClick is raised, as the grid does.</summary>

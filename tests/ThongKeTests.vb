@@ -115,7 +115,7 @@ Public Class ThongKeTests
                                                     Next
                                                 End Sub
                           chon.Start()
-                          GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtMaKH, {New KeyEventArgs(Keys.Enter)})
+                          SuKien.Phim(f.txtMaKH, Keys.Enter)
                           Assert.Equal("Quán Một", f.txtTenKH.Text)
                           Assert.Equal("1:2000 | 2:2000 {0000001=2000} | 2:2000 {1-Quán Một-Huế-090=2000} | 2:12:2000", Xem(f))
                           f.txtMaKH.Text = ""
