@@ -54,15 +54,15 @@ Public Class frmMain
                 If (fso.folderexists(ts_pathsaoluu) = False) Then
                     Call MsgBox("Không tìm thấy đường dẫn sao lưu dữ liệu")
                 Else
-                    Dim HThoi_Gian As String
+                    Dim thoigian As String
                     ' The backup file is named from the current time as
                     ' hours-minutes-seconds-day-month-year.bak, so backups taken at different
                     ' moments do not overwrite each other.
-                    HThoi_Gian = Trim(Format(Date.Now, "HH-mm-ss-dd-MM-yyyy"))
+                    thoigian = Format(Date.Now, "HH-mm-ss-dd-MM-yyyy")
                     ' Closing brackets in the database name are doubled for the bracketed
                     ' identifier, and single quotes in the path are doubled for the string
                     ' literal.
-                    query("backup database [" & Replace(databasename, "]", "]]") & "] to disk='" & Replace(ts_pathsaoluu, "'", "''") & "\" & HThoi_Gian & ".bak'")
+                    query("backup database [" & Replace(databasename, "]", "]]") & "] to disk='" & Replace(ts_pathsaoluu, "'", "''") & "\" & thoigian & ".bak'")
                 End If
                 Call frmFlash.Close()
                 Application.DoEvents()
@@ -451,8 +451,8 @@ Public Class frmMain
         dl.LoadConfig()
 
         'Load cấu hình font    
-        If ts_fontName <> "" Then ts_myFont = New Font(ts_fontName, CType(ts_fontsize, Single), FontStyle.Regular)
-        If ts_fontNamerp <> "" Then ts_myFontrp = New Font(ts_fontNamerp, CType(ts_fontsizerp, Single), FontStyle.Regular)
+        If ts_fontName <> "" Then ts_myFont = New Font(ts_fontName, ts_fontsize, FontStyle.Regular)
+        If ts_fontNamerp <> "" Then ts_myFontrp = New Font(ts_fontNamerp, ts_fontsizerp, FontStyle.Regular)
         setFont()
         nhanflash = "Đang khởi động..."
         Call frmFlash.Show()

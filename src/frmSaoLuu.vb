@@ -36,7 +36,7 @@ Public Class frmSaoLuu
             Exit Sub
         End If
         ' Named from the current time as hours-minutes-seconds-day-month-year.bak, as frmMain's exit.
-        Dim taptin As String = IO.Path.Combine(thumuc, Trim(Format(Date.Now, "HH-mm-ss-dd-MM-yyyy")) & ".bak")
+        Dim taptin As String = IO.Path.Combine(thumuc, Format(Date.Now, "HH-mm-ss-dd-MM-yyyy") & ".bak")
         nhanflash = "Đang sao lưu dữ liệu..."
         frmFlash.Show()
         Application.DoEvents()
