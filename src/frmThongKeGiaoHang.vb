@@ -71,10 +71,10 @@ Public Class frmThongKeGiaoHang
     ''' Esc reaches this handler even when a child control has focus, because KeyPreview is on in
     ''' the designer.
     ''' </summary>
-    Private Sub frmThongKePhieuNhap_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmThongKeGiaoHang_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then Me.Close()
     End Sub
-    Private Sub frmNhapXuatTon_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmThongKeGiaoHang_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetFont()
         LoadQuy()
         LoadLoai()
@@ -87,9 +87,9 @@ Public Class frmThongKeGiaoHang
         Call cmdXem.Select()
     End Sub
     Private Sub cobLoai_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cobLoai.KeyDown
-        ' Key code 13 is Enter. It moves focus to the first date or quarter box that belongs to
-        ' the chosen report type.
-        If e.KeyCode = 13 Then
+        ' Enter moves focus to the first date or quarter box that belongs to the chosen report
+        ' type.
+        If e.KeyCode = Keys.Enter Then
             Select Case cobLoai.Text
                 Case "Ngày"
                     dNgay.Focus()
@@ -162,34 +162,34 @@ Public Class frmThongKeGiaoHang
         End Select
     End Sub
     Private Sub dNgay_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dNgay.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             cmdXem.Focus()
         End If
     End Sub
     Private Sub cobQuy_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cobQuy.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             dNam.Focus()
         End If
     End Sub
 
     Private Sub dThang_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dThang.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             cmdXem.Focus()
         End If
     End Sub
     Private Sub dTuThang_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dTuThang.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             dDenThang.Focus()
         End If
     End Sub
     Private Sub dDenThang_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dDenThang.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             cmdXem.Focus()
         End If
     End Sub
 
     Private Sub dNam_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dNam.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             cmdXem.Focus()
         End If
     End Sub
@@ -266,21 +266,21 @@ Public Class frmThongKeGiaoHang
         ' Grouping and the group total use column names, not positions, so "Số phiếu" and "Tổng
         ' tiền" must exist in the view under exactly these names.
         GridView2.Columns("Số phiếu").GroupIndex = 0
-        Dim e As New DevExpress.XtraGrid.GridGroupSummaryItem
-        e.FieldName = "Tổng tiền"
-        e.SummaryType = DevExpress.Data.SummaryItemType.Sum
-        e.DisplayFormat = "{0:n0}"
+        Dim item As New DevExpress.XtraGrid.GridGroupSummaryItem
+        item.FieldName = "Tổng tiền"
+        item.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        item.DisplayFormat = "{0:n0}"
         ' Puts each slip's sum under the Tổng tiền column in the group footer, in addition to the
         ' grand total on the footer row.
-        e.ShowInGroupColumnFooter = GridView2.Columns("Tổng tiền")
+        item.ShowInGroupColumnFooter = GridView2.Columns("Tổng tiền")
         GridView2.GroupSummary.Clear()
-        GridView2.GroupSummary.Add(e)
+        GridView2.GroupSummary.Add(item)
 
         ' Groups start expanded so the detail rows are visible right after loading.
         GridView2.ExpandAllGroups()
         GridView2.BestFitColumns()
     End Sub
-    Private Sub ThongKeGroupKhachHang()
+    Private Sub ThongKeGroupXeTai()
         Dim s As String = "select * from vThongKeGiaoHangGroupXeTai" + dk + " ORDER BY CONVERT(int, [Số phiếu])"
         ' Chuỗi ket nối với database  
         dt_adapter = New SqlClient.SqlDataAdapter(s, connectstring)
@@ -315,13 +315,13 @@ Public Class frmThongKeGiaoHang
         ' The view must expose a column named exactly "Xe tải" for this grouping and "Tổng tiền"
         ' for the group total.
         GridView4.Columns("Xe tải").GroupIndex = 0
-        Dim e As New DevExpress.XtraGrid.GridGroupSummaryItem
-        e.FieldName = "Tổng tiền"
-        e.SummaryType = DevExpress.Data.SummaryItemType.Sum
-        e.DisplayFormat = "{0:n0}"
-        e.ShowInGroupColumnFooter = GridView4.Columns("Tổng tiền")
+        Dim item As New DevExpress.XtraGrid.GridGroupSummaryItem
+        item.FieldName = "Tổng tiền"
+        item.SummaryType = DevExpress.Data.SummaryItemType.Sum
+        item.DisplayFormat = "{0:n0}"
+        item.ShowInGroupColumnFooter = GridView4.Columns("Tổng tiền")
         GridView4.GroupSummary.Clear()
-        GridView4.GroupSummary.Add(e)
+        GridView4.GroupSummary.Add(item)
 
         GridView4.ExpandAllGroups()
         GridView4.BestFitColumns()
@@ -411,36 +411,36 @@ Public Class frmThongKeGiaoHang
                     dTuThang.Focus()
                     Exit Sub
                 End If
-                Dim S1, S2, S3, s4 As String
+                Dim kthuc, txtngay, txtthang, bdau As String
                 If dTuThang.DateTime.Day < 10 Then
-                    S2 = "0" & dTuThang.DateTime.Day
+                    txtngay = "0" & dTuThang.DateTime.Day
                 Else
-                    S2 = dTuThang.DateTime.Day
+                    txtngay = dTuThang.DateTime.Day
                 End If
                 If dTuThang.DateTime.Month < 10 Then
-                    S3 = "0" & dTuThang.DateTime.Month
+                    txtthang = "0" & dTuThang.DateTime.Month
                 Else
-                    S3 = dTuThang.DateTime.Month
+                    txtthang = dTuThang.DateTime.Month
                 End If
                 ' Builds the start date as yyyyMMdd with zero padding so it has the same shape
                 ' as CONVERT style 112 and sorts as a date. For example, day 5, month 3, year 2024
                 ' gives "20240305".
-                s4 = dTuThang.DateTime.Year & S3 & S2
+                bdau = dTuThang.DateTime.Year & txtthang & txtngay
 
                 If dDenThang.DateTime.Day < 10 Then
-                    S2 = "0" & dDenThang.DateTime.Day
+                    txtngay = "0" & dDenThang.DateTime.Day
                 Else
-                    S2 = dDenThang.DateTime.Day
+                    txtngay = dDenThang.DateTime.Day
                 End If
                 If dDenThang.DateTime.Month < 10 Then
-                    S3 = "0" & dDenThang.DateTime.Month
+                    txtthang = "0" & dDenThang.DateTime.Month
                 Else
-                    S3 = dDenThang.DateTime.Month
+                    txtthang = dDenThang.DateTime.Month
                 End If
 
-                S1 = dDenThang.DateTime.Year & S3 & S2
+                kthuc = dDenThang.DateTime.Year & txtthang & txtngay
 
-                dk = " where (CONVERT (VARCHAR(8), [Ngày lập], 112) between '" & s4 & "' and '" & S1 + "')" & sqlxt
+                dk = " where (CONVERT (VARCHAR(8), [Ngày lập], 112) between '" & bdau & "' and '" & kthuc + "')" & sqlxt
                 gd = "Từ tháng " & dTuThang.Text & " đến tháng " & dDenThang.Text
             Case "Quý"
                 ' Val of an empty or non-numeric text is 0, so a blank quarter is rejected here.
@@ -488,7 +488,7 @@ Public Class frmThongKeGiaoHang
         Application.DoEvents()
         Call ThongKeTheoPhieu()
         Call ThongKeGroupPhieu()
-        Call ThongKeGroupKhachHang()
+        Call ThongKeGroupXeTai()
         Call ThongKeChiTiet()
         frmFlash.Close()
     End Sub
@@ -537,33 +537,33 @@ Public Class frmThongKeGiaoHang
                     dTuThang.Focus()
                     Exit Sub
                 End If
-                Dim S1, S2, S3, s4 As String
+                Dim kthuc, txtngay, txtthang, bdau As String
                 If dTuThang.DateTime.Day < 10 Then
-                    S2 = "0" & dTuThang.DateTime.Day
+                    txtngay = "0" & dTuThang.DateTime.Day
                 Else
-                    S2 = dTuThang.DateTime.Day
+                    txtngay = dTuThang.DateTime.Day
                 End If
                 If dTuThang.DateTime.Month < 10 Then
-                    S3 = "0" & dTuThang.DateTime.Month
+                    txtthang = "0" & dTuThang.DateTime.Month
                 Else
-                    S3 = dTuThang.DateTime.Month
+                    txtthang = dTuThang.DateTime.Month
                 End If
-                s4 = dTuThang.DateTime.Year & S3 & S2
+                bdau = dTuThang.DateTime.Year & txtthang & txtngay
 
                 If dDenThang.DateTime.Day < 10 Then
-                    S2 = "0" & dDenThang.DateTime.Day
+                    txtngay = "0" & dDenThang.DateTime.Day
                 Else
-                    S2 = dDenThang.DateTime.Day
+                    txtngay = dDenThang.DateTime.Day
                 End If
                 If dDenThang.DateTime.Month < 10 Then
-                    S3 = "0" & dDenThang.DateTime.Month
+                    txtthang = "0" & dDenThang.DateTime.Month
                 Else
-                    S3 = dDenThang.DateTime.Month
+                    txtthang = dDenThang.DateTime.Month
                 End If
 
-                S1 = dDenThang.DateTime.Year & S3 & S2
+                kthuc = dDenThang.DateTime.Year & txtthang & txtngay
 
-                dk = " where (CONVERT (VARCHAR(8), [Ngày lập], 112) between '" & s4 & "' and '" & S1 + "')" & sqlxt
+                dk = " where (CONVERT (VARCHAR(8), [Ngày lập], 112) between '" & bdau & "' and '" & kthuc + "')" & sqlxt
                 gd = "Từ tháng " & dTuThang.Text & " đến tháng " & dDenThang.Text
             Case "Quý"
                 If Val(cobQuy.Text) <= 0 Then
@@ -796,13 +796,11 @@ Public Class frmThongKeGiaoHang
         ' Column_Label: Tên cột trong sheet
         ' Row_Num: Số thứ tự của dòng trong sheet
         ' tValue: Giá trị sẽ được lưu trữ vào cell.
-        Dim s As String
-        s = Column_Label & Row_Num
-        tSheet.Range(s).Value = tValue
+        tSheet.Range(Column_Label & Row_Num).Value = tValue
     End Sub
     Private Sub cmdExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExcel.Click
         Dim filename As String
-        Dim oldciI As Globalization.CultureInfo
+        Dim oldCulture As Globalization.CultureInfo
         ' Same tab-index mapping as in cmdIn_Click: 0 is GridView1, 1 is GridView2, 2 is GridView4
         ' and 3 is GridView3.
         Select Case XtraTabControl1.SelectedTabPageIndex
@@ -822,7 +820,7 @@ Public Class frmThongKeGiaoHang
                     GridView1.ExportToXls(filename)
                     ' The thread culture is switched to en-US only for the Excel automation calls.
                     ' It is put back at the end of this branch.
-                    oldciI = System.Threading.Thread.CurrentThread.CurrentCulture
+                    oldCulture = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     Dim ExcelApp As Object = CreateObject("Excel.Application")
                     Dim ExcelBook As Object = ExcelApp.Workbooks.Open(filename)
@@ -845,7 +843,7 @@ Public Class frmThongKeGiaoHang
                     ' The workbook is left open and Excel is made visible so the user sees the
                     ' saved file.
                     tSheet.application.visible = True
-                    System.Threading.Thread.CurrentThread.CurrentCulture = oldciI
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCulture
                 Else
                     frmFlash.Close()
                 End If
@@ -864,7 +862,7 @@ Public Class frmThongKeGiaoHang
                 If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     filename = SaveFileDialog1.FileName
                     GridView2.ExportToXls(filename)
-                    oldciI = System.Threading.Thread.CurrentThread.CurrentCulture
+                    oldCulture = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     Dim ExcelApp As Object = CreateObject("Excel.Application")
                     Dim ExcelBook As Object = ExcelApp.Workbooks.Open(filename)
@@ -880,7 +878,7 @@ Public Class frmThongKeGiaoHang
 
                     MsgBox("Export excel thành công")
                     tSheet.application.visible = True
-                    System.Threading.Thread.CurrentThread.CurrentCulture = oldciI
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCulture
                 Else
                     frmFlash.Close()
                 End If
@@ -898,7 +896,7 @@ Public Class frmThongKeGiaoHang
                 If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     filename = SaveFileDialog1.FileName
                     GridView4.ExportToXls(filename)
-                    oldciI = System.Threading.Thread.CurrentThread.CurrentCulture
+                    oldCulture = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     Dim ExcelApp As Object = CreateObject("Excel.Application")
                     Dim ExcelBook As Object = ExcelApp.Workbooks.Open(filename)
@@ -914,7 +912,7 @@ Public Class frmThongKeGiaoHang
 
                     MsgBox("Export excel thành công")
                     tSheet.application.visible = True
-                    System.Threading.Thread.CurrentThread.CurrentCulture = oldciI
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCulture
                 Else
                     frmFlash.Close()
                 End If
@@ -932,7 +930,7 @@ Public Class frmThongKeGiaoHang
                 If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     filename = SaveFileDialog1.FileName
                     GridView3.ExportToXls(filename)
-                    oldciI = System.Threading.Thread.CurrentThread.CurrentCulture
+                    oldCulture = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     Dim ExcelApp As Object = CreateObject("Excel.Application")
                     Dim ExcelBook As Object = ExcelApp.Workbooks.Open(filename)
@@ -948,7 +946,7 @@ Public Class frmThongKeGiaoHang
 
                     MsgBox("Export excel thành công")
                     tSheet.application.visible = True
-                    System.Threading.Thread.CurrentThread.CurrentCulture = oldciI
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCulture
                 Else
                     frmFlash.Close()
                 End If
@@ -987,7 +985,7 @@ Public Class frmThongKeGiaoHang
             e.Info.DisplayText = i.ToString
         End If
     End Sub
-    Private Sub cobKH_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cobXeTai.SelectedIndexChanged
+    Private Sub cobXeTai_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cobXeTai.SelectedIndexChanged
         If cobXeTai.Text = "" Then
             cobMaXeTai.Text = ""
         ElseIf cobXeTai.SelectedIndex >= 0 Then

@@ -2,7 +2,6 @@ Public Class frmThongKeKhachNhanQua
     Dim dt_table As New DataTable
     Dim dt_view As New DataView
     Dim dt_adapter As New Data.SqlClient.SqlDataAdapter
-    Dim strtaobang As String
 
     Private Sub cmdXem_Click(sender As Object, e As EventArgs) Handles cmdXem.Click
         If dChonNam.Text = "" Then
@@ -26,28 +25,15 @@ Public Class frmThongKeKhachNhanQua
         cmdThoat.Left = cmdIn.Left + cmdIn.Width + 5
     End Sub
 
-    Private Sub frmThongkeBanTheoNgay_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmThongKeKhachNhanQua_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         dChonNam.EditValue = Date.Now
         SetFont()
     End Sub
 
     Private Sub LoadG()
 
-        Dim clsDL As New ClsDuLieu
         Dim strsql As String = ""
         Dim i As Integer
-        Dim ngaythangnam, strngay, strthang As String
-        If dChonNam.DateTime.Day < 10 Then
-            strngay = "0" & dChonNam.DateTime.Day
-        Else
-            strngay = CStr(dChonNam.DateTime.Day)
-        End If
-        If dChonNam.DateTime.Month < 10 Then
-            strthang = "0" & dChonNam.DateTime.Month
-        Else
-            strthang = CStr(dChonNam.DateTime.Month)
-        End If
-        ngaythangnam = strthang & "/" & strngay & "/" & dChonNam.DateTime.Year
 
         ' A customer is listed once per slip with a gift, so the same customer can appear several
         ' times. NULL gifts are dropped too, because a comparison with NULL is not true.
@@ -85,9 +71,9 @@ Public Class frmThongKeKhachNhanQua
         e.Info.DisplayText = rowHandle.ToString()
     End Sub
 
-    Private Sub SurroundingSub1()
+    Private Sub InBaoCao()
 
-        Dim rpLaiXe As New rpBangLai
+        Dim rp As New rpBangLai
 
         Dim strngay, strthang As String
 
@@ -103,37 +89,37 @@ Public Class frmThongKeKhachNhanQua
             strthang = CStr(Now.Month)
         End If
 
-        rpLaiXe.lblTenDV.Text = ts_tendonvi
-        rpLaiXe.lblDiachi.Text = "Địa chỉ: " & ts_diachidonvi
-        rpLaiXe.lblDienthoai.Text = "Điện thoại: " & ts_dienthoaidv
-        rpLaiXe.lblTitie.Text = "THỐNG KÊ KHÁCH HÀNG NHẬN QUÀ TRONG NĂM"
-        rpLaiXe.lblGiaiDoan.Text = "Năm " & dChonNam.DateTime.Year
+        rp.lblTenDV.Text = ts_tendonvi
+        rp.lblDiachi.Text = "Địa chỉ: " & ts_diachidonvi
+        rp.lblDienthoai.Text = "Điện thoại: " & ts_dienthoaidv
+        rp.lblTitie.Text = "THỐNG KÊ KHÁCH HÀNG NHẬN QUÀ TRONG NĂM"
+        rp.lblGiaiDoan.Text = "Năm " & dChonNam.DateTime.Year
 
         ' Without a configured font name, the report keeps its own fonts.
         If ts_fontNamerp <> "" Then
-            rpLaiXe.lblTenDV.Font = New System.Drawing.Font(ts_fontNamerp, 10.0!, System.Drawing.FontStyle.Bold)
-            rpLaiXe.lblDiachi.Font = New System.Drawing.Font(ts_fontNamerp, 9.0!, System.Drawing.FontStyle.Regular)
-            rpLaiXe.lblDienthoai.Font = New System.Drawing.Font(ts_fontNamerp, 9.0!, System.Drawing.FontStyle.Regular)
-            rpLaiXe.lblTitie.Font = New System.Drawing.Font(ts_fontNamerp, 10.0!, System.Drawing.FontStyle.Bold)
-            rpLaiXe.lblGiaiDoan.Font = New System.Drawing.Font(ts_fontNamerp, 9.0!, System.Drawing.FontStyle.Regular)
-            rpLaiXe.lblNgayin.Font = New System.Drawing.Font(ts_fontNamerp, 9.0!, System.Drawing.FontStyle.Italic)
-            rpLaiXe.lblLapBang.Font = New System.Drawing.Font(ts_fontNamerp, 10.0!, System.Drawing.FontStyle.Bold)
+            rp.lblTenDV.Font = New System.Drawing.Font(ts_fontNamerp, 10.0!, System.Drawing.FontStyle.Bold)
+            rp.lblDiachi.Font = New System.Drawing.Font(ts_fontNamerp, 9.0!, System.Drawing.FontStyle.Regular)
+            rp.lblDienthoai.Font = New System.Drawing.Font(ts_fontNamerp, 9.0!, System.Drawing.FontStyle.Regular)
+            rp.lblTitie.Font = New System.Drawing.Font(ts_fontNamerp, 10.0!, System.Drawing.FontStyle.Bold)
+            rp.lblGiaiDoan.Font = New System.Drawing.Font(ts_fontNamerp, 9.0!, System.Drawing.FontStyle.Regular)
+            rp.lblNgayin.Font = New System.Drawing.Font(ts_fontNamerp, 9.0!, System.Drawing.FontStyle.Italic)
+            rp.lblLapBang.Font = New System.Drawing.Font(ts_fontNamerp, 10.0!, System.Drawing.FontStyle.Bold)
         End If
 
-        rpLaiXe.lblNgayin.Text = ts_diadanh & ", ngày " & strngay & " tháng " & strthang & " năm " & Now.Year
+        rp.lblNgayin.Text = ts_diadanh & ", ngày " & strngay & " tháng " & strthang & " năm " & Now.Year
 
-        rpLaiXe.lblVerSion.Text = "Phần mềm " & tenphanmem & " version: " & _
+        rp.lblVerSion.Text = "Phần mềm " & tenphanmem & " version: " & _
             String.Format("{0}.{1:0}", My.Application.Info.Version.Major, My.Application.Info.Version.Minor)
-        rpLaiXe.lblTaikhoan.Text = "Tài khoản in: " & tennvdn
-        If ts_pathlogo <> "" Then rpLaiXe.plogo.Image = Image.FromFile(ts_pathlogo)
+        rp.lblTaikhoan.Text = "Tài khoản in: " & tennvdn
+        If ts_pathlogo <> "" Then rp.plogo.Image = Image.FromFile(ts_pathlogo)
 
         ' The report prints the grid control itself, so it only has data after Xem has filled gv1.
-        rpLaiXe.PrintableComponentContainer1.PrintableComponent = gv1
-        Dim reportPrintTool1 As New DevExpress.XtraReports.UI.ReportPrintTool(rpLaiXe)
+        rp.PrintableComponentContainer1.PrintableComponent = gv1
+        Dim reportPrintTool1 As New DevExpress.XtraReports.UI.ReportPrintTool(rp)
         reportPrintTool1.ShowPreview()
     End Sub
 
     Private Sub cmdIn_Click(sender As Object, e As EventArgs) Handles cmdIn.Click
-        SurroundingSub1()
+        InBaoCao()
     End Sub
 End Class

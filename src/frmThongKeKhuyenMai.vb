@@ -4,7 +4,6 @@ Public Class frmThongKeKhuyenMai
     Dim dt_table As New DataTable
     Dim dt_view As New DataView
     Dim dt_adapter As New SqlClient.SqlDataAdapter
-    Dim strtaobang As String
     Dim makhcu As String
     Private Sub cmdXem_Click(sender As System.Object, e As System.EventArgs) Handles cmdXem.Click
         LoadG()
@@ -22,7 +21,7 @@ Public Class frmThongKeKhuyenMai
         cmdThoat.Left = cmdIn.Left + cmdIn.Width + 5
     End Sub
 
-    Private Sub frmThongkeBanTheoNgay_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmThongKeKhuyenMai_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Both dates start as today, so the first Xem shows only today's promotions.
         dTuNgay.EditValue = Date.Now
         dDenngay.EditValue = Date.Now
@@ -31,7 +30,6 @@ Public Class frmThongKeKhuyenMai
 
 
     Private Sub LoadG()
-        Dim cls As New ClsDuLieu
         Dim strngaylap_den As String
         Dim strSQL As String = ""
         Dim ngay As String
@@ -123,17 +121,16 @@ Public Class frmThongKeKhuyenMai
     End Sub
 
     Private Sub GridView1_CustomDrawRowIndicator(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowIndicatorCustomDrawEventArgs) Handles GridView1.CustomDrawRowIndicator
-        Dim id As Integer
-        id = e.RowHandle
+        Dim rowHandle As Integer = e.RowHandle
         ' Negative handles belong to non-data rows such as the auto filter row, and those keep
         ' their default text. Data row handle 0 shows as "1".
-        If id >= 0 Then
-            id = id + 1
-            e.Info.DisplayText = id.ToString
+        If rowHandle >= 0 Then
+            rowHandle = rowHandle + 1
+            e.Info.DisplayText = rowHandle.ToString
         End If
     End Sub
 
-    Private Sub SurroundingSub1()
+    Private Sub InBaoCao()
         Dim rp As rpKhuyenMai = New rpKhuyenMai()
         Dim ngay As String
         Dim thang As String
@@ -177,8 +174,8 @@ Public Class frmThongKeKhuyenMai
         ' The report prints the grid as it is shown now, with any auto filter applied. It does not
         ' re-run the query.
         rp.PrintableComponentContainer1.PrintableComponent = gv1
-        Dim Providename As New DevExpress.XtraReports.UI.ReportPrintTool(rp)
-        Providename.ShowPreview()
+        Dim reportPrintTool1 As New DevExpress.XtraReports.UI.ReportPrintTool(rp)
+        reportPrintTool1.ShowPreview()
     End Sub
     Private Sub txtMaKH_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMaKH.Enter
         cochon = False
@@ -210,10 +207,10 @@ Public Class frmThongKeKhuyenMai
             ' name is still blank.
             If txtMaKH.Text <> makhcu Then
                 If Not cochon Then
-                    Dim clsuser As New ClsDuLieu
+                    Dim cls As New ClsDuLieu
                     Dim dr As SqlDataReader
-                    Dim strmakh As String = "select makh, tenkh from tbl_khachhang where makh=N'" & Replace(txtMaKH.Text, "'", "''") & "'"
-                    dr = clsuser.ExeCuteReader(strmakh)
+                    Dim strSql As String = "select makh, tenkh from tbl_khachhang where makh=N'" & Replace(txtMaKH.Text, "'", "''") & "'"
+                    dr = cls.ExeCuteReader(strSql)
                     If dr.Read() = True Then
                         txtMaKH.Text = dr.GetString(0)
                         txtTenKH.Text = dr.GetString(1)
@@ -228,10 +225,10 @@ Public Class frmThongKeKhuyenMai
             Else
                 If txtTenKH.Text = "" Then
                     If Not cochon Then
-                        Dim clsuser As New ClsDuLieu
+                        Dim cls As New ClsDuLieu
                         Dim dr As SqlDataReader
-                        Dim strmakh As String = "select makh, tenkh from tbl_khachhang where makh=N'" & Replace(txtMaKH.Text, "'", "''") & "'"
-                        dr = clsuser.ExeCuteReader(strmakh)
+                        Dim strSql As String = "select makh, tenkh from tbl_khachhang where makh=N'" & Replace(txtMaKH.Text, "'", "''") & "'"
+                        dr = cls.ExeCuteReader(strSql)
                         If dr.Read() = True Then
                             txtMaKH.Text = dr.GetString(0)
                             txtTenKH.Text = dr.GetString(1)
@@ -251,10 +248,10 @@ Public Class frmThongKeKhuyenMai
         If txtMaKH.Text = "" Then
             txtTenKH.Text = ""
         Else
-            Dim clsuser As New ClsDuLieu
+            Dim cls As New ClsDuLieu
             Dim dr As SqlDataReader
-            Dim strmakh As String = "select makh, tenkh from tbl_khachhang where makh=N'" & Replace(txtMaKH.Text, "'", "''") & "'"
-            dr = clsuser.ExeCuteReader(strmakh)
+            Dim strSql As String = "select makh, tenkh from tbl_khachhang where makh=N'" & Replace(txtMaKH.Text, "'", "''") & "'"
+            dr = cls.ExeCuteReader(strSql)
             If dr.Read() = True Then
                 ' Writing the stored code back raises this event again only if the text differs,
                 ' for example in letter case. The second lookup then finds the same row and stops.
@@ -269,7 +266,7 @@ Public Class frmThongKeKhuyenMai
     End Sub
 
     Private Sub cmdIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdIn.Click
-        SurroundingSub1()
+        InBaoCao()
     End Sub
 
     Private Sub dTuNgay_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dTuNgay.KeyDown

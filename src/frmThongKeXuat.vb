@@ -60,7 +60,7 @@ Public Class frmThongKeXuat
         Me.cobQuy.Properties.Items.Add(3)
         Me.cobQuy.Properties.Items.Add(4)
     End Sub
-    Private Sub frmThongKePhieuNhap_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmThongKeXuat_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
@@ -83,10 +83,10 @@ Public Class frmThongKeXuat
     End Sub
 
     ''' <summary>
-    ''' Enter (key 13) moves focus to the first input of the chosen type.
+    ''' Enter moves focus to the first input of the chosen type.
     ''' </summary>
     Private Sub cobLoai_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles cobLoai.KeyDown
-        If e.KeyCode() = 13 Then
+        If e.KeyCode = Keys.Enter Then
             Select Case Me.cobLoai.Text
                 Case "Ngày"
                     Me.dNgay.Focus()
@@ -168,37 +168,37 @@ Public Class frmThongKeXuat
     End Sub
 
     Private Sub dNgay_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles dNgay.KeyDown
-        If e.KeyCode() = 13 Then
+        If e.KeyCode = Keys.Enter Then
             cmdXem.Focus()
         End If
     End Sub
 
     Private Sub cobQuy_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles cobQuy.KeyDown
-        If e.KeyCode() = 13 Then
+        If e.KeyCode = Keys.Enter Then
             dNam.Focus()
         End If
     End Sub
 
     Private Sub dThang_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles dThang.KeyDown
-        If e.KeyCode() = 13 Then
+        If e.KeyCode = Keys.Enter Then
             cmdXem.Focus()
         End If
     End Sub
 
     Private Sub dTuThang_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles dTuThang.KeyDown
-        If e.KeyCode() = 13 Then
+        If e.KeyCode = Keys.Enter Then
             Me.dDenThang.Focus()
         End If
     End Sub
 
     Private Sub dDenThang_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles dDenThang.KeyDown
-        If e.KeyCode() = 13 Then
+        If e.KeyCode = Keys.Enter Then
             cmdXem.Focus()
         End If
     End Sub
 
     Private Sub dNam_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles dNam.KeyDown
-        If e.KeyCode() = 13 Then
+        If e.KeyCode = Keys.Enter Then
             cmdXem.Focus()
         End If
     End Sub
@@ -340,7 +340,7 @@ Public Class frmThongKeXuat
     End Sub
     Private Sub cmdXem_Click(sender As Object, e As System.EventArgs) Handles cmdXem.Click
         Dim txtngay, txtthang, strCan As String
-        Dim succhua As Double
+        Dim quy As Double
         ' The customer filter is applied only when a name is shown, and the name is filled only by
         ' a successful code lookup. A typed code that was not found therefore adds no filter.
         ' Single quotes are doubled so the code stays inside the N'...' literal. The clause starts
@@ -388,10 +388,10 @@ Public Class frmThongKeXuat
                     Me.dTuThang.Focus()
                     Exit Sub
                 End If
-                ' Style 101 in the WHERE clause renders [Ngày lập] as mm/dd/yyyy, so both ends are
-                ' built in that same zero-padded shape. For example, day 5 of month 3 becomes
-                ' "03/05/" followed by the year. Without the padding, "3/5/" would not line up
-                ' with the text SQL produces.
+                ' Both ends are built as yyyyMMdd with zero padding, the shape of CONVERT style
+                ' 112 in the WHERE clause. For example, day 5 of month 3 of 2024 becomes
+                ' "20240305". Without the padding, "202435" would not line up with the text SQL
+                ' produces.
                 If Me.dTuThang.DateTime.Day < 10 Then
                     txtngay = "0" & Me.dTuThang.DateTime.Day
                 Else
@@ -435,17 +435,17 @@ Public Class frmThongKeXuat
                 ' and gd keep whatever the previous run set. The list is fixed by LoadQuy and text
                 ' entry is disabled. Quarter q covers months 3q-2 to 3q; for example, quarter 3 is
                 ' months 7 to 9.
-                succhua = Val(Me.cobQuy.Text)
-                If succhua = 1 Then
+                quy = Val(Me.cobQuy.Text)
+                If quy = 1 Then
                     dk = " where [Tháng]>=1 and [Tháng]<= 3 and [Năm]=" & Me.dNam.DateTime.Year & strCan
                     gd = "Quý 1 năm " & Me.dNam.DateTime.Year
-                ElseIf succhua = 2 Then
+                ElseIf quy = 2 Then
                     dk = " where [Tháng]>=4 and [Tháng]<= 6 and [Năm]=" & Me.dNam.DateTime.Year & strCan
                     gd = "Quý 2 năm " & Me.dNam.DateTime.Year
-                ElseIf succhua = 3 Then
+                ElseIf quy = 3 Then
                     dk = " where [Tháng]>=7 and [Tháng]<= 9 and [Năm]=" & Me.dNam.DateTime.Year & strCan
                     gd = "Quý 3 năm " & Me.dNam.DateTime.Year
-                ElseIf succhua = 4 Then
+                ElseIf quy = 4 Then
                     dk = " where [Tháng]>=10 and [Tháng]<= 12 and [Năm]=" & Me.dNam.DateTime.Year & strCan
                     gd = "Quý 4 năm " & Me.dNam.DateTime.Year
                 End If
@@ -479,7 +479,7 @@ Public Class frmThongKeXuat
     ''' </summary>
     Private Sub cmdIn_Click(sender As Object, e As System.EventArgs) Handles cmdIn.Click
         Dim txtngay, txtthang, strCan As String
-        Dim succhua As Double
+        Dim quy As Double
         If Me.txtTenKH.Text = "" Then
             strCan = ""
         Else
@@ -553,17 +553,17 @@ Public Class frmThongKeXuat
                     Me.dNam.Focus()
                     Exit Sub
                 End If
-                succhua = Val(Me.cobQuy.Text)
-                If succhua = 1 Then
+                quy = Val(Me.cobQuy.Text)
+                If quy = 1 Then
                     dk = " where [Tháng]>=1 and [Tháng]<= 3 and [Năm]=" & Me.dNam.DateTime.Year & strCan
                     gd = "Quý 1 năm " & Me.dNam.DateTime.Year
-                ElseIf succhua = 2 Then
+                ElseIf quy = 2 Then
                     dk = " where [Tháng]>=4 and [Tháng]<= 6 and [Năm]=" & Me.dNam.DateTime.Year & strCan
                     gd = "Quý 2 năm " & Me.dNam.DateTime.Year
-                ElseIf succhua = 3 Then
+                ElseIf quy = 3 Then
                     dk = " where [Tháng]>=7 and [Tháng]<= 9 and [Năm]=" & Me.dNam.DateTime.Year & strCan
                     gd = "Quý 3 năm " & Me.dNam.DateTime.Year
-                ElseIf succhua = 4 Then
+                ElseIf quy = 4 Then
                     dk = " where [Tháng]>=10 and [Tháng]<= 12 and [Năm]=" & Me.dNam.DateTime.Year & strCan
                     gd = "Quý 4 năm " & Me.dNam.DateTime.Year
                 End If
@@ -744,10 +744,8 @@ Public Class frmThongKeXuat
     ''' <summary>
     ''' Writes one cell through late binding; "A" with row 1 addresses cell A1.
     ''' </summary>
-    Public Sub Set_Range_Value(tSheet As Object, Column_Label As [String], Row_Num As Integer, tValue As [Object])
-        Dim str As [String] = Column_Label & Row_Num
-
-        tSheet.Range(str).Value = tValue
+    Public Sub Set_Range_Value(tSheet As Object, Column_Label As String, Row_Num As Integer, tValue As Object)
+        tSheet.Range(Column_Label & Row_Num).Value = tValue
     End Sub
 
     Private Sub cmdExcel_Click(sender As Object, e As System.EventArgs) Handles cmdExcel.Click
@@ -769,7 +767,7 @@ Public Class frmThongKeXuat
                     ' The grid is written to disk first. Excel then reopens that file, adds the
                     ' two heading rows and saves it in place.
                     GridView1.ExportToXls(strLuu)
-                    Dim cb As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+                    Dim oldCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     ' Late-bound Excel calls made under a non-en-US thread culture are known to
                     ' fail on some Excel installations. The culture is therefore switched before
                     ' Excel is started, and put back when the export is done.
@@ -791,7 +789,7 @@ Public Class frmThongKeXuat
                     ' Excel is made visible only after the save and the success message, leaving
                     ' the workbook open for the user.
                     mysheet.application.visible = True
-                    System.Threading.Thread.CurrentThread.CurrentCulture = cb
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCulture
                 Else
                     frmFlash.Close()
                 End If
@@ -808,7 +806,7 @@ Public Class frmThongKeXuat
                 If Me.SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     strLuu = SaveFileDialog1.FileName
                     GridView2.ExportToXls(strLuu)
-                    Dim cb As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+                    Dim oldCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     Dim appExcel As Object
                     appExcel = CreateObject("Excel.Application")
@@ -822,7 +820,7 @@ Public Class frmThongKeXuat
                     frmFlash.Close()
                     MsgBox("Export excel thành công")
                     mysheet.application.visible = True
-                    System.Threading.Thread.CurrentThread.CurrentCulture = cb
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCulture
                 Else
                     frmFlash.Close()
                 End If
@@ -839,7 +837,7 @@ Public Class frmThongKeXuat
                 If Me.SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     strLuu = SaveFileDialog1.FileName
                     GridView4.ExportToXls(strLuu)
-                    Dim cb As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+                    Dim oldCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     Dim appExcel As Object
                     appExcel = CreateObject("Excel.Application")
@@ -853,7 +851,7 @@ Public Class frmThongKeXuat
                     frmFlash.Close()
                     MsgBox("Export excel thành công")
                     mysheet.application.visible = True
-                    System.Threading.Thread.CurrentThread.CurrentCulture = cb
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCulture
                 Else
                     frmFlash.Close()
                 End If
@@ -870,7 +868,7 @@ Public Class frmThongKeXuat
                 If Me.SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     strLuu = SaveFileDialog1.FileName
                     GridView3.ExportToXls(strLuu)
-                    Dim cb As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+                    Dim oldCulture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
                     Dim appExcel As Object
                     appExcel = CreateObject("Excel.Application")
@@ -884,7 +882,7 @@ Public Class frmThongKeXuat
                     frmFlash.Close()
                     MsgBox("Export excel thành công")
                     mysheet.application.visible = True
-                    System.Threading.Thread.CurrentThread.CurrentCulture = cb
+                    System.Threading.Thread.CurrentThread.CurrentCulture = oldCulture
                 Else
                     frmFlash.Close()
                 End If
@@ -939,7 +937,7 @@ Public Class frmThongKeXuat
     ''' tenloaichon globals after it closes. Enter always moves on to Xem.
     ''' </summary>
     Private Sub txtMaKH_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtMaKH.KeyDown
-        If e.KeyCode() = 13 Then
+        If e.KeyCode = Keys.Enter Then
             If txtMaKH.Text = "" Then
                 bienchonloai = "thongkephieuxuat"
                 Dim frm As New frmKhachHang
@@ -950,8 +948,8 @@ Public Class frmThongKeXuat
             End If
             Me.cmdXem.Focus()
         Else
-            ' Key 37 is Left arrow. At the start of the field, it steps back to the type list.
-            If e.KeyCode() = 37 And txtMaKH.SelectionStart <= 0 Then
+            ' At the start of the field, Left steps back to the type list.
+            If e.KeyCode = Keys.Left And txtMaKH.SelectionStart <= 0 Then
                 Me.cobLoai.Focus()
             End If
         End If

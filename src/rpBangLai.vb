@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class rpBangLai
 
-    Private Sub rpChamCong_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+    Private Sub rpBangLai_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
 
     End Sub
 End Class

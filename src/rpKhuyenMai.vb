@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class rpKhuyenMai
 
-    Private Sub rpChamCong_BeforePrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+    Private Sub rpKhuyenMai_BeforePrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
 
     End Sub
 End Class
